@@ -39,7 +39,7 @@ Public Class frmBackup
         ToolTip1.IsBalloon = True
 
         ' The stored value must convert with CInt. When it is missing, 5 is used.
-        BkupLoop = CInt(GetRegInfo("Backup", "BkupLoop", "5"))
+        BkupLoop = CInt(GetRegInfo("Startup", "BkupLoop", "5"))
         ComboBox1.Items.Clear()
         ' The generation count can be chosen from 1 to 30.
         For i As Integer = 1 To 30

@@ -193,7 +193,6 @@ Partial Class frmMDIForm
         Me.tsSummaryView.Name = "tsSummaryView"
         Me.tsSummaryView.Size = New System.Drawing.Size(23, 22)
         Me.tsSummaryView.ToolTipText = "サマリービューを開く"
-        Me.tsSummaryView.Visible = False
         '
         'ToolStripSeparator2
         '
@@ -375,7 +374,6 @@ Partial Class frmMDIForm
         Me.mnSummaryView.Name = "mnSummaryView"
         Me.mnSummaryView.Size = New System.Drawing.Size(202, 22)
         Me.mnSummaryView.Text = "サマリービュー(&S)"
-        Me.mnSummaryView.Visible = False
         '
         'mnHojyo
         '

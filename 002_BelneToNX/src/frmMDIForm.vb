@@ -507,8 +507,8 @@ Friend Class frmMDIForm
 
             Case 1  ' テーブルビュー
                 Me.Text = "徒然MyGarden.NX／テーブルビュー"
-                frmTableView.MdiParent = Me
-                frmTableView.Show()
+                frmScheduleView.MdiParent = Me
+                frmScheduleView.Show()
 
             Case 2  ' リストビュー
                 Me.Text = "徒然MyGarden.NX／リストビュー"
@@ -532,6 +532,11 @@ Friend Class frmMDIForm
                 frm菜園Layout.MdiParent = Me
 
                 frm菜園Layout.Show()
+
+            Case 6  ' サマリービュー
+                Me.Text = "徒然MyGarden.NX／サマリービュー"
+                frmSummaryView.MdiParent = Me
+                frmSummaryView.Show()
 
         End Select
 
@@ -943,7 +948,7 @@ Friend Class frmMDIForm
             Dim i, j As Integer
 
             ' The sheet uses colmax + 1 columns, because column 1 holds the row header.
-            Dim colmax As Integer = frmTableView.DataGridView1.ColumnCount
+            Dim colmax As Integer = frmScheduleView.DataGridView1.ColumnCount
             Dim xlAppl As Excel.Application
             Dim xlBooks As Excel.Workbooks
             Dim xlBook As Excel.Workbook
@@ -999,14 +1004,14 @@ Friend Class frmMDIForm
 
             ' 農作業項目......................................
             For j = 0 To colmax - 1
-                xlAppl.Cells(3, j + 2) = frmTableView.DataGridView1.Columns(j).HeaderCell.Value
+                xlAppl.Cells(3, j + 2) = frmScheduleView.DataGridView1.Columns(j).HeaderCell.Value
 
                 ' "> 0" colours a header only when 日 or 土 is not its first character. 日 is tested
                 ' first, so a header holding both characters is red. The list view uses ">= 0",
                 ' which matches any position.
-                If frmTableView.DataGridView1.Columns(j).HeaderCell.Value.ToString.IndexOf("日") > 0 Then
+                If frmScheduleView.DataGridView1.Columns(j).HeaderCell.Value.ToString.IndexOf("日") > 0 Then
                     xlAppl.Cells(3, j + 2).Font.Color = &HFF            ' フォントの色を変更可
-                ElseIf frmTableView.DataGridView1.Columns(j).HeaderCell.Value.ToString.IndexOf("土") > 0 Then
+                ElseIf frmScheduleView.DataGridView1.Columns(j).HeaderCell.Value.ToString.IndexOf("土") > 0 Then
                     xlAppl.Cells(3, j + 2).Font.Color = &HFF0000        ' フォントの色を変更可
                 End If
             Next j
@@ -1018,14 +1023,14 @@ Friend Class frmMDIForm
 
             ' 作物ごと......................................
             pj = 3
-            For i = 0 To frmTableView.DataGridView1.RowCount - 1
+            For i = 0 To frmScheduleView.DataGridView1.RowCount - 1
                 pj += 1
-                xlAppl.Cells(pj, 1) = frmTableView.DataGridView1.Rows(i).HeaderCell.Value
+                xlAppl.Cells(pj, 1) = frmScheduleView.DataGridView1.Rows(i).HeaderCell.Value
                 xlAppl.Cells(pj, 1).Interior.Color = ColorTranslator.ToWin32(BaseMiddleColor2)
 
-                For j = 0 To frmTableView.DataGridView1.ColumnCount - 1
+                For j = 0 To frmScheduleView.DataGridView1.ColumnCount - 1
                     ' The DataGridView indexer takes the column first and then the row.
-                    xlAppl.Cells(pj, j + 2) = frmTableView.DataGridView1(j, i).Value
+                    xlAppl.Cells(pj, j + 2) = frmScheduleView.DataGridView1(j, i).Value
                 Next j
             Next i
 
