@@ -1,0 +1,690 @@
+Imports System.IO
+Imports TALNOREL_ClassLibrary
+
+''' <summary>
+''' 農作業の入力（ビュー０）：作物ツリー、１～２か月分の日付グリッド（DGView1_00…／DGView2_00…）、
+''' 日付への直接入力、ドラッグ＆ドロップ（Ctrlで複写）、右クリックメニュー、アンドゥ／リドゥ。
+''' 処理の本体は各モジュール（Mdセルへの直接入力、Md日誌のDragAndDrop操作、Md日誌のContextMenu操作、
+''' Mdクラスカラー、MdUndoRedo、Md日誌データReadWrite）にあり、このフォームは画面とそれらをつなぐ。
+''' ツリー・メモ・リンク・菜園情報の表示サブは他のビューも既定のインスタンスで呼ぶため、
+''' 引数とグローバル変数だけで動く（ビュー０が閉じていてもよい）。
+''' </summary>
+Public Class frmDataInput
+    Dim LoadSw As Boolean
+    Friend DGView1(41) As DataGridView      ' 前月（２か月表示の左又は上）の日付グリッド
+    Friend DGView2(41) As DataGridView      ' 当月（Togetu）の日付グリッド
+    Dim CalTitle(1) As Label                ' カレンダーの年月
+    Dim YobiLabel(1, 6) As Label            ' 曜日の見出し
+    Dim SelDate As Date                     ' 写真を表示している日付
+    Private WithEvents TBox As TextBox      ' 直接入力用（frmMDIForm の上に浮かべる）
+
+    Public Sub New()
+        InitializeComponent()
+        YobiColor0 = Color.Red
+        YobiColor6 = Color.Blue
+        DGViewCreateSub()
+    End Sub
+
+    '-----------------------------------------------------------------------
+    ' 日付グリッドの生成：１列、行 n は番号 n の記録、最後の行は追加用の空行
+    '-----------------------------------------------------------------------
+    Private Sub DGViewCreateSub()
+        For g As Integer = 0 To 1
+            Dim pnl As Panel = If(g = 0, CalPanel1, CalPanel2)
+            Dim dgvs() As DataGridView = If(g = 0, DGView1, DGView2)
+            CalTitle(g) = New Label With {.TextAlign = ContentAlignment.MiddleCenter, .BackColor = Color.Transparent, .Font = New Font("メイリオ", 10, FontStyle.Bold)}
+            pnl.Controls.Add(CalTitle(g))
+            For j As Integer = 0 To 6
+                YobiLabel(g, j) = New Label With {.TextAlign = ContentAlignment.MiddleCenter, .BackColor = Color.Transparent}
+                pnl.Controls.Add(YobiLabel(g, j))
+            Next
+            For i As Integer = 0 To 41
+                Dim dgv As New DataGridView
+                dgv.Name = "DGView" & (g + 1) & "_" & i.ToString("00")
+                dgv.ColumnCount = 1
+                dgv.Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
+                dgv.Columns(0).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+                dgv.RowHeadersVisible = False
+                dgv.AllowUserToAddRows = False
+                dgv.AllowUserToDeleteRows = False
+                dgv.AllowUserToResizeRows = False
+                dgv.AllowUserToResizeColumns = False
+                dgv.ReadOnly = True
+                dgv.MultiSelect = False
+                dgv.SelectionMode = DataGridViewSelectionMode.FullRowSelect
+                dgv.ScrollBars = ScrollBars.Vertical
+                dgv.BorderStyle = BorderStyle.None
+                dgv.CellBorderStyle = DataGridViewCellBorderStyle.None
+                dgv.EnableHeadersVisualStyles = False
+                dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+                dgv.ColumnHeadersDefaultCellStyle.WrapMode = DataGridViewTriState.False
+                dgv.DefaultCellStyle.Font = New Font(fontName1, fontSize1)
+                dgv.DefaultCellStyle.SelectionBackColor = SelRowBgColor
+                dgv.DefaultCellStyle.SelectionForeColor = Color.Black
+                dgv.AllowDrop = True
+                AddHandler dgv.MouseDown, AddressOf DGView_MouseDown
+                AddHandler dgv.MouseMove, AddressOf DGView_MouseMove
+                AddHandler dgv.MouseUp, AddressOf DGView_MouseUp
+                AddHandler dgv.MouseDoubleClick, AddressOf DGView_MouseDoubleClick
+                AddHandler dgv.KeyDown, AddressOf DGView_KeyDown
+                AddHandler dgv.DragOver, AddressOf DGView_DragOver
+                AddHandler dgv.DragDrop, AddressOf DGView_DragDrop
+                AddHandler dgv.Paint, AddressOf DGView_Paint
+                AddHandler dgv.Leave, AddressOf DGView_Leave
+                pnl.Controls.Add(dgv)
+                dgvs(i) = dgv
+            Next
+        Next
+    End Sub
+
+    Private Sub frmDataInput_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        LoadSw = False
+        ControlBox = False
+        WindowState = FormWindowState.Maximized
+        BackColor = BaseMiddleColor2
+        SplitContainer1.BackColor = BaseMiddleColor2
+        SplitContainer3.BackColor = BaseMiddleColor2
+        CalPanel1.BackColor = BaseMiddleColor
+        CalPanel2.BackColor = BaseMiddleColor
+        RichTextBox1.BackColor = BaseMiddleColor2
+        RichTextBox1.ReadOnly = True
+        Label4.Text = ""
+
+        frmMDIForm.ssLabel2.Text = ""
+        frmMDIForm.ssLabel3.Text = ""
+        frmMDIForm.ssLabel4.Text = ""
+
+        ' 未設定（0）は環境設定の既定と同じく２か月表示
+        If CalenSu = 0 Then CalenSu = 2
+
+        ClassContextMenuCreateSub(csClass)
+        InputAreaReadySub(TBox)
+        DgvNoushigotoArray = New Control() {CalPanel1, CalPanel2, TBox}
+        PhotoControlArrayDefineSub(Panel4)
+        AddHandler SplitContainer2.Panel1.Resize, AddressOf CalPanel_Resize
+
+        UndoBtn.Enabled = (UndoCtr > 0)
+        RedoBtn.Enabled = (UndoCtr < UndoMaxCtr)
+    End Sub
+
+    Private Sub frmDataInput_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        SplitContainer1.SplitterDistance = GetRegInfo("Startup", "Splitter1Panel1Width", SplitContainer1.SplitterDistance)
+        SplitContainer2.SplitterDistance = SplitContainer2.Width - CInt(GetRegInfo("Startup", "Splitter2Panel2Width", 170))
+        SplitContainer3.SplitterDistance = GetRegInfo("Startup", "Splitter3Panel1Width", SplitContainer3.SplitterDistance)
+        Grp1Grp2ResizeSub(SplitContainer3, GroupBox1, GroupBox2)
+        SpContainer3visibleInitSub(Me, SplitContainer1, SplitContainer3, VisibleBtn)
+        Label4.Width = TreeView1.Width
+        Panel5.Left = (Panel1.Width - Panel5.Width) / 2
+
+        TreeViewInitDispSub(TreeView1, True)
+        CalenTitleEditSub()
+        CalendarLayoutSub()
+        ' 前回の作物（無くなっていればルート）を選ぶ
+        TreeView1.SelectedNode = If(NodeSearch(TreeView1, CurNodeKey), TreeView1.Nodes(0))
+        tNodeSelectSub(TreeView1.SelectedNode)
+        CalendarEditSub()
+        InputCellSetSub(CurDateGridFunc(), -1)
+        TreeView1.Focus()
+
+        frmMDIForm.ssLabel4.Text = "[PageUp]前月へ [PageDown]翌月へ [Home]今月へ [ダブルクリック][Enter]入力 [Esc]取消 [Del]削除 [Ctrl]+ドラッグ 複写"
+        LoadSw = True
+    End Sub
+
+    Private Sub frmDataInput_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        If LoadSw Then
+            Panel5.Left = (Panel1.Width - Panel5.Width) / 2
+            SaveRegInfo("Startup", "Splitter1Panel1Width", SplitContainer1.SplitterDistance)
+            SaveRegInfo("Startup", "Splitter2Panel2Width", SplitContainer2.Width - SplitContainer2.SplitterDistance)
+        End If
+    End Sub
+
+    Private Sub frmDataInput_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        InputEndSub(True)
+    End Sub
+
+    Private Sub frmDataInput_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' 入力用テキストボックスの親は frmMDIForm なので、ここで破棄する
+        TBox.Dispose()
+        ClassContextMenuDisposeSub()
+        InputDGView = Nothing
+    End Sub
+
+    Sub Panel1_Paint(sender As Object, e As PaintEventArgs) Handles Panel1.Paint
+        Dim gt As New Gradation()
+        gt.ControlGradation(Panel1, e.Graphics, BaseMiddleColor, BaseLightColor, SystemColors.Control, 3)
+    End Sub
+
+    Private Sub SplitContainer1_SplitterMoved(sender As Object, e As SplitterEventArgs) Handles SplitContainer1.SplitterMoved
+        If LoadSw Then
+            SaveRegInfo("Startup", "Splitter1Panel1Width", SplitContainer1.SplitterDistance)
+            Label4.Width = TreeView1.Width
+        End If
+    End Sub
+
+    Private Sub SplitContainer2_SplitterMoved(sender As Object, e As SplitterEventArgs) Handles SplitContainer2.SplitterMoved
+        If LoadSw Then SaveRegInfo("Startup", "Splitter2Panel2Width", SplitContainer2.Width - SplitContainer2.SplitterDistance)
+    End Sub
+
+    Private Sub SplitContainer3_SplitterMoved(sender As Object, e As SplitterEventArgs) Handles SplitContainer3.SplitterMoved
+        If LoadSw Then
+            SaveRegInfo("Startup", "Splitter3Panel1Width", SplitContainer3.SplitterDistance)
+            Grp1Grp2ResizeSub(SplitContainer3, GroupBox1, GroupBox2)
+        End If
+    End Sub
+
+    Private Sub VisibleBtn_Click(sender As Object, e As EventArgs) Handles VisibleBtn.Click
+        SpContainer3visibleSub(Me, SplitContainer1, SplitContainer3, VisibleBtn)
+    End Sub
+
+    Private Sub CalPanel_Resize(sender As Object, e As EventArgs)
+        If LoadSw Then CalendarLayoutSub()
+    End Sub
+
+#Region "カレンダー"
+    '-----------------------------------------------------------------------
+    ' カレンダーの配置：２か月分は横長なら左右、縦長なら上下に並べる
+    '-----------------------------------------------------------------------
+    Private Sub CalendarLayoutSub()
+        Dim w As Integer = SplitContainer2.Panel1.ClientSize.Width
+        Dim h As Integer = SplitContainer2.Panel1.ClientSize.Height
+        CalPanel1.Visible = (CalenSu <> 1)
+        If CalenSu = 1 Then
+            CalPanel2.SetBounds(0, 0, w, h)
+        ElseIf w > h * 1.3 Then
+            CalPanel1.SetBounds(0, 0, w \ 2 - 2, h)
+            CalPanel2.SetBounds(w \ 2 + 2, 0, w - w \ 2 - 2, h)
+        Else
+            CalPanel1.SetBounds(0, 0, w, h \ 2 - 2)
+            CalPanel2.SetBounds(0, h \ 2 + 2, w, h - h \ 2 - 2)
+        End If
+        Dim th As Integer = CInt(24 * perDPIY), yh As Integer = CInt(18 * perDPIY)
+        For g As Integer = 0 To 1
+            Dim pnl As Panel = If(g = 0, CalPanel1, CalPanel2)
+            Dim dgvs() As DataGridView = If(g = 0, DGView1, DGView2)
+            Dim cw As Single = pnl.ClientSize.Width / 7.0F
+            Dim ch As Single = (pnl.ClientSize.Height - th - yh) / 6.0F
+            pnl.SuspendLayout()
+            CalTitle(g).SetBounds(0, 0, pnl.ClientSize.Width, th)
+            For i As Integer = 0 To 41
+                ' 横 i Mod 7（曜日）、縦 i \ 7（週）。1ピクセルの隙間を罫線にする
+                Dim x As Integer = CInt((i Mod 7) * cw), y As Integer = th + yh + CInt((i \ 7) * ch)
+                If i < 7 Then YobiLabel(g, i).SetBounds(x, th, CInt((i + 1) * cw) - x, yh)
+                dgvs(i).ColumnHeadersHeight = CInt(20 * perDPIY)
+                dgvs(i).SetBounds(x, y, Math.Max(CInt((i Mod 7 + 1) * cw) - x - 1, 0), Math.Max(th + yh + CInt((i \ 7 + 1) * ch) - y - 1, 0))
+            Next
+            pnl.ResumeLayout()
+        Next
+    End Sub
+
+    '-----------------------------------------------------------------------
+    ' カレンダーの見出し：CurDate の月を当月（Togetu）とし、年月・曜日・各セルの日付（yyyymmdd）を設定
+    '-----------------------------------------------------------------------
+    Public Sub CalenTitleEditSub()
+        Togetu = CurDate.ToString("yyyy/MM")
+        ' 週の始めは weekFlag が True なら月曜日
+        Yobi = If(weekFlag, {"月", "火", "水", "木", "金", "土", "日"}, {"日", "月", "火", "水", "木", "金", "土"})
+        For g As Integer = 0 To 1
+            Dim Tuitachi As Date = New Date(CurDate.Year, CurDate.Month, 1).AddMonths(g - 1)
+            Dim TopDate As Date = Tuitachi.AddDays(-((Tuitachi.DayOfWeek - If(weekFlag, 1, 0) + 7) Mod 7))
+            CalTitle(g).Text = Tuitachi.ToString("yyyy年M月")
+            For j As Integer = 0 To 6
+                YobiLabel(g, j).Text = Yobi(j)
+                YobiLabel(g, j).ForeColor = If(Yobi(j) = "日", YobiColor0, If(Yobi(j) = "土", YobiColor6, Color.Black))
+            Next
+            For i As Integer = 0 To 41
+                yyyymmdd(g, i) = TopDate.AddDays(i).ToString("yyyy/MM/dd")
+            Next
+        Next
+    End Sub
+
+    '-----------------------------------------------------------------------
+    ' カレンダーの内容：記念日・二十四節気・休日の見出しと、選択中の作物（CurNodeKey）の記録
+    '-----------------------------------------------------------------------
+    Public Sub CalendarEditSub()
+        For g As Integer = 0 To 1
+            kinenFileReadSub(g, 41)
+            Dim dgvs() As DataGridView = If(g = 0, DGView1, DGView2)
+            Dim Tuki As String = CDate(Togetu & "/01").AddMonths(g - 1).ToString("yyyy/MM")
+            For i As Integer = 0 To 41
+                Dim Hizuke As Date = CDate(yyyymmdd(g, i))
+                Dim TukiFlag As Boolean = (Hizuke.ToString("yyyy/MM") = Tuki)
+                Dim dgv As DataGridView = dgvs(i)
+                Sekki(g, i) = SekkiZasetuGetFunc(Hizuke)
+                With dgv.Columns(0)
+                    .HeaderText = Hizuke.Day & " " & Sekki(g, i) & If(Sekki(g, i) <> "" AndAlso kinen(g, i) <> "", "・", "") & kinen(g, i)
+                    .HeaderCell.ToolTipText = .HeaderText
+                    ' 日曜日と休日は赤、土曜日は青、前後の月は灰色
+                    .HeaderCell.Style.ForeColor = If(Not TukiFlag, Color.Gray, If(Hizuke.DayOfWeek = DayOfWeek.Sunday OrElse YasumiFunc(Hizuke) = 1, YobiColor0, If(Hizuke.DayOfWeek = DayOfWeek.Saturday, YobiColor6, Color.Black)))
+                    .HeaderCell.Style.BackColor = If(TukiFlag, BaseLightColor, IgnoreColor)
+                End With
+
+                Dim ary() As String = If(CurNodeKey = "", Nothing, DiaryReadEngineFunc(Hizuke, "作物", {CurNodeKey}))
+                Dim Kensu As Integer = If(ary Is Nothing, 0, ary.Length)
+                dgv.BackgroundColor = If(Kensu > 0, InputBackColor, If(TukiFlag, TogetuColor, ZengetuColor))
+                dgv.Rows.Clear()
+                dgv.RowCount = Kensu + 1
+                For n As Integer = 0 To Kensu - 1
+                    ' 記録：key ⇥ 番号 ⇥ 作業 ⇥ クラス ⇥ 日付。行番号 = 記録の番号
+                    Dim f() As String = Split(ary(n), vbTab)
+                    dgv(0, CInt(f(1))).Value = f(2)
+                    dgv(0, CInt(f(1))).Tag = CInt(f(3))
+                    dgv.Rows(CInt(f(1))).DefaultCellStyle.BackColor = classIDColorSet(CInt(f(3)))
+                Next
+                dgv(0, Kensu).Value = ""
+                dgv(0, Kensu).Tag = 0
+                dgv.Rows(Kensu).DefaultCellStyle.BackColor = dgv.BackgroundColor
+                dgv.ClearSelection()
+            Next
+        Next
+    End Sub
+
+    ' 当月のカレンダーで CurDate のグリッド
+    Private Function CurDateGridFunc() As DataGridView
+        Return DGView2((CurDate.Date - CDate(yyyymmdd(1, 0))).Days)
+    End Function
+
+    ' グリッドの日付（名前の DGView1/2 と末尾２桁から yyyymmdd を引く）
+    Private Function GridDateFunc(ByVal dgv As DataGridView) As Date
+        Return CDate(yyyymmdd(If(dgv.Name.Substring(0, 7) = "DGView1", 0, 1), CInt(dgv.Name.Substring(8))))
+    End Function
+
+    Private Sub MonthMoveSub(ByVal Tukisu As Integer)
+        CurDate = If(Tukisu = 0, Today, CurDate.AddMonths(Tukisu))
+        CalenTitleEditSub()
+        CalendarEditSub()
+        InputCellSetSub(CurDateGridFunc(), -1)
+    End Sub
+
+    Private Sub MonthBtn_Click(sender As Object, e As EventArgs) Handles BackBtn.Click, TodayBtn.Click, NextBtn.Click
+        MonthMoveSub(If(sender Is BackBtn, -1, If(sender Is NextBtn, 1, 0)))
+    End Sub
+
+    Private Sub frmDataInput_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        Select Case e.KeyCode
+            Case Keys.PageUp : MonthMoveSub(-1)
+            Case Keys.PageDown : MonthMoveSub(1)
+            Case Keys.Home : MonthMoveSub(0)
+            Case Else : Return
+        End Select
+        e.Handled = True
+    End Sub
+#End Region
+
+#Region "日付グリッドの操作"
+    '-----------------------------------------------------------------------
+    ' 入力セル（InputDGView, InputRowIdx）の設定：枠の再描画、ステータスバー、その日の写真
+    '-----------------------------------------------------------------------
+    Private Sub InputCellSetSub(ByVal dgv As DataGridView, ByVal row As Integer)
+        If InputDGView IsNot Nothing Then InputDGView.Invalidate()
+        InputDGView = dgv
+        InputRowIdx = row
+        dgv.Invalidate()
+        Dim g As Integer = If(dgv.Name.Substring(0, 7) = "DGView1", 0, 1), i As Integer = CInt(dgv.Name.Substring(8))
+        Dim Hizuke As Date = GridDateFunc(dgv)
+        frmMDIForm.ssLabel3.Text = Hizuke.ToString("yyyy/M/d") & "（" & "日月火水木金土".Substring(Hizuke.DayOfWeek, 1) & "）　" & Sekki(g, i) & "　" & kinen(g, i)
+        If Hizuke <> SelDate Then
+            SelDate = Hizuke
+            PhotoDrawSub(SelDate, CurNodeKey, Panel4, GroupBox4, ToolTip1)
+        End If
+    End Sub
+
+    Private Sub DGView_MouseDown(sender As Object, e As MouseEventArgs)
+        Dim dgv As DataGridView = sender
+        InputCellSetSub(dgv, dgv.HitTest(e.X, e.Y).RowIndex)
+        If (e.Button And MouseButtons.Left) = MouseButtons.Left Then doDragStartSub(dgv, e)
+    End Sub
+
+    Private Sub DGView_MouseMove(sender As Object, e As MouseEventArgs)
+        doDragMoveSub(sender, e)
+    End Sub
+
+    Private Sub DGView_MouseUp(sender As Object, e As MouseEventArgs)
+        If (e.Button And MouseButtons.Right) = MouseButtons.Right AndAlso CurNodeKey <> "" Then
+            Dim DateIdx As Integer = CInt(sender.Name.Substring(8))
+            ContextMenuOpenSub(ContextMenuStrip1, csDelete, csCopy, csCut, csPaste, csClass, DateIdx, sender, e)
+        End If
+    End Sub
+
+    Private Sub DGView_MouseDoubleClick(sender As Object, e As MouseEventArgs)
+        If (e.Button And MouseButtons.Left) = MouseButtons.Left Then InputStartSub(sender, sender.HitTest(e.X, e.Y).RowIndex)
+    End Sub
+
+    Private Sub DGView_KeyDown(sender As Object, e As KeyEventArgs)
+        Dim dgv As DataGridView = sender
+        Dim row As Integer = If(dgv.CurrentCell Is Nothing, -1, dgv.CurrentCell.RowIndex)
+        Select Case e.KeyCode
+            Case Keys.Enter, Keys.F2
+                InputStartSub(dgv, row)
+                e.Handled = True
+            Case Keys.Delete
+                If row >= 0 AndAlso CStr(dgv(0, row).Value) <> "" Then
+                    csDGView = dgv
+                    csRowIdx = row
+                    ContextMenuDoSub("csDelete", 0)
+                End If
+                e.Handled = True
+        End Select
+    End Sub
+
+    Private Sub DGView_Leave(sender As Object, e As EventArgs)
+        sender.ClearSelection()
+    End Sub
+
+    ' 当日の枠（TojituBorderColor）と入力セルの枠（CurBorderColor：当日は実線、当日でなければ破線）
+    Private Sub DGView_Paint(sender As Object, e As PaintEventArgs)
+        Dim dgv As DataGridView = sender
+        Dim TojituFlag As Boolean = (GridDateFunc(dgv) = Today)
+        If dgv Is InputDGView OrElse TojituFlag Then
+            Using pn As New Pen(If(dgv Is InputDGView, CurBorderColor, TojituBorderColor), 2)
+                If Not TojituFlag Then pn.DashStyle = Drawing2D.DashStyle.Dash
+                e.Graphics.DrawRectangle(pn, 1, 1, dgv.Width - 2, dgv.Height - 2)
+            End Using
+        End If
+    End Sub
+
+    Private Sub DGView_DragOver(sender As Object, e As DragEventArgs)
+        Dim dgv As DataGridView = sender
+        doDragOverSub(e, dgv)
+    End Sub
+
+    Private Sub DGView_DragDrop(sender As Object, e As DragEventArgs)
+        Dim dgv As DataGridView = sender
+        Dim DateIdx As Integer = CInt(dgv.Name.Substring(8))
+        If doDrop1(dgv, DateIdx) Then
+            DragDataDeleteSub(dgv, DateIdx)
+            CalendarEditSub()
+        End If
+    End Sub
+#End Region
+
+#Region "直接入力"
+    '-----------------------------------------------------------------------
+    ' 入力開始：行の上にテキストボックスを重ねる（空き領域と空行は追加、記録の行は変更）
+    '-----------------------------------------------------------------------
+    Private Sub InputStartSub(ByVal dgv As DataGridView, ByVal row As Integer)
+        If CurNodeKey = "" Then
+            frmMDIForm.ssLabel3.Text = "作物を選んでから入力して下さい"
+            Return
+        End If
+        If row < 0 Then row = dgv.RowCount - 1
+        InputCellSetSub(dgv, row)
+        dgv.CurrentCell = dgv(0, row)
+        oldCellText = CStr(dgv(0, row).Value)
+        TextBoxSetSub(dgv, 0, row, TBox)
+        TBox.Text = oldCellText
+        TBox.Visible = True
+        TBox.BringToFront()
+        TBox.Focus()
+        TBox.SelectAll()
+    End Sub
+
+    '-----------------------------------------------------------------------
+    ' 入力終了：Commit が True なら確定（追加・変更・空なら削除、アンドゥ用の保存はCellEndEditSub）
+    '-----------------------------------------------------------------------
+    Friend Sub InputEndSub(ByVal Commit As Boolean)
+        If Not TBox.Visible Then Return
+        TBox.Visible = False
+        Dim newText As String = TabCrlfDeleteSub(TBox)
+        If Commit AndAlso newText <> oldCellText Then
+            CellEndEditSub(GridDateFunc(InputDGView), InputRowIdx, oldCellText, newText)
+            CalendarEditSub()
+        End If
+    End Sub
+
+    Private Sub TBox_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles TBox.PreviewKeyDown
+        If e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Escape Then e.IsInputKey = True
+    End Sub
+
+    Private Sub TBox_KeyDown(sender As Object, e As KeyEventArgs) Handles TBox.KeyDown
+        If e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Escape Then
+            e.SuppressKeyPress = True
+            InputEndSub(e.KeyCode = Keys.Enter)
+            InputDGView.Focus()
+        End If
+    End Sub
+
+    Private Sub TBox_Leave(sender As Object, e As EventArgs) Handles TBox.Leave
+        InputEndSub(True)
+    End Sub
+#End Region
+
+#Region "右クリックメニュー・アンドゥ／リドゥ"
+    Private Sub ContextMenuStrip1_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles ContextMenuStrip1.ItemClicked
+        Select Case e.ClickedItem.Name
+            Case "csDelete", "csCopy", "csCut", "csPaste"
+                ContextMenuStrip1.Close()
+                ContextMenuDoSub(e.ClickedItem.Name, 0)
+        End Select
+    End Sub
+
+    Private Sub csClass_DropDownItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles csClass.DropDownItemClicked
+        ' csClass00～05 はクラス１～６、csClass06 はリセット（０）、それ以外はキャンセル
+        Select Case e.ClickedItem.Name
+            Case "csClass00" To "csClass06"
+                ContextMenuStrip1.Close()
+                ContextMenuDoSub("csClass", (CInt(e.ClickedItem.Name.Substring(7)) + 1) Mod 7)
+        End Select
+    End Sub
+
+    Private Sub csClass_DropDownOpening(sender As Object, e As EventArgs) Handles csClass.DropDownOpening
+        ClassDropDownOpeningSub(CInt(csDGView(0, csRowIdx).Tag))
+    End Sub
+
+    Private Sub csClass_DropDownClosed(sender As Object, e As EventArgs) Handles csClass.DropDownClosed
+        ClassDropDownClosedSub()
+    End Sub
+
+    '-----------------------------------------------------------------------
+    ' 右クリックメニュー（と[Del]キー）の実行：コピー以外は前後の日誌をアンドゥ用に保存する
+    '-----------------------------------------------------------------------
+    Private Sub ContextMenuDoSub(ByVal MenuName As String, ByVal ClassId As Integer)
+        Dim Hizuke As Date = GridDateFunc(csDGView)
+        If MenuName = "csCopy" Then
+            csCopySub(Hizuke, csRowIdx)
+            Return
+        End If
+        PreUndoDataSaveSub(TTabs.iTDIARY, Hizuke, Nothing)
+        Select Case MenuName
+            Case "csDelete" : DiaryDeleteSub(Hizuke, CurNodeKey, csRowIdx)
+            Case "csCut" : csCutSub(Hizuke, CurNodeKey, csRowIdx)
+            ' 空行への貼り付けは追加（-1）、記録の行へは上書き
+            Case "csPaste" : csPasteSub(Hizuke, If(csRowIdx >= 0 AndAlso CStr(csDGView(0, csRowIdx).Value) <> "", csRowIdx, -1))
+            Case "csClass" : DiaryUpdateSub(Hizuke, csRowIdx, 4, CStr(ClassId))
+        End Select
+        UndoDataSaveSub(TTabs.iTDIARY, Hizuke, Nothing)
+        CalendarEditSub()
+    End Sub
+
+    Private Sub UndoBtn_Click(sender As Object, e As EventArgs) Handles UndoBtn.Click
+        doUndoSub()
+    End Sub
+
+    Private Sub RedoBtn_Click(sender As Object, e As EventArgs) Handles RedoBtn.Click
+        doRedoSub()
+    End Sub
+#End Region
+
+#Region "作物ツリーと付帯情報（他のビューからも呼ばれる）"
+    Private Sub TreeView1_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles TreeView1.AfterSelect
+        If LoadSw Then
+            tNodeSelectSub(e.Node)
+            CalendarEditSub()
+        End If
+    End Sub
+
+    Private Sub TreeView1_AfterExpand(sender As Object, e As TreeViewEventArgs) Handles TreeView1.AfterExpand
+        If LoadSw Then TreeViewAfterExpandSub(TreeView1, e)
+    End Sub
+
+    '-----------------------------------------------------------------------
+    ' 作物の選択（ビュー０）：CurNodeKey の設定とメモ・URL・ファイルリンク・菜園情報・写真の表示
+    '-----------------------------------------------------------------------
+    Public Sub tNodeSelectSub(ByVal node As TreeNode)
+        If node Is Nothing Then Return
+        TreeViewSelectSub(TreeView1, node, Label4)
+        MemoDataReadSub(CurNodeKey, CurNodeText, RichTextBox1, GroupBox3)
+        UrlDataReadSub(CurNodeKey, Panel2, GroupBox1)
+        UrlAddHandleSub()
+        fLinkDataReadSub(CurNodeKey, Panel3, GroupBox2)
+        fLinkAddHandleSub()
+        GargenInfoEditSub(CurNodeKey, GroupBox5, InfoLabel, Today)
+        PhotoDrawSub(SelDate, CurNodeKey, Panel4, GroupBox4, ToolTip1)
+    End Sub
+
+    '-----------------------------------------------------------------------
+    ' 作物ツリー：ルート（Tag "Root"）の下に分類（Tag "分類"+key）、その下に作物（Tag "作物"+key）
+    '-----------------------------------------------------------------------
+    Public Sub TreeViewInitDispSub(ByVal tv As TreeView, ByVal AllExpand As Boolean)
+        tv.Nodes.Clear()
+        Dim rootNode As New TreeNode("作物一覧") With {.Tag = "Root"}
+        tv.Nodes.Add(rootNode)
+        For Each Bunrui As Boolean In {True, False}
+            For Each ele As Xml.XmlElement In xmlCatRoot.ChildNodes
+                If (ele.GetAttribute("親key") = "") = Bunrui Then
+                    Dim node As New TreeNode(ele.InnerText) With {.Tag = If(Bunrui, "分類", "作物") & ele.GetAttribute("key")}
+                    node.ForeColor = CatStatusColorGetFunc(ele.GetAttribute("状態"))
+                    Dim Oya As TreeNode = If(Bunrui, rootNode, If(NodeSearch(tv, ele.GetAttribute("親key")), rootNode))
+                    Oya.Nodes.Add(node)
+                End If
+            Next
+        Next
+        If AllExpand Then tv.ExpandAll()
+    End Sub
+
+    ' ノードの選択：CurNodeKey／CurNodeText を設定し（ルートは ""）、次回の起動用に保存する
+    Public Sub TreeViewSelectSub(ByVal tv As TreeView, ByVal node As TreeNode, ByVal lbl As Label)
+        If node.Tag = "Root" Then
+            CurNodeKey = ""
+            CurNodeText = ""
+        Else
+            CurNodeKey = node.Tag.ToString.Substring(2, 5)
+            CurNodeText = node.Text
+        End If
+        lbl.Text = If(node.Parent Is Nothing OrElse node.Parent.Tag = "Root", CurNodeText, node.Parent.Text & "／" & CurNodeText)
+        SaveRegInfo("Startup", "CurNodeKey", CurNodeKey)
+    End Sub
+
+    ' 展開した分類の作物が見えるようにスクロールする
+    Public Sub TreeViewAfterExpandSub(ByVal tv As TreeView, ByVal e As TreeViewEventArgs)
+        If e.Node.Nodes.Count > 0 Then e.Node.LastNode.EnsureVisible()
+        e.Node.EnsureVisible()
+    End Sub
+
+    ' 作物の状態（属性「状態」）の文字色：指定なしは通常色、何か指定があれば灰色
+    Public Function CatStatusColorGetFunc(ByVal status As String) As Color
+        Return If(String.IsNullOrEmpty(status), SystemColors.WindowText, Color.Gray)
+    End Function
+
+    ' メモ：memoFolder\<作物key>.rtf（RTF、箇条書きの番号も保持）
+    Public Sub MemoDataReadSub(ByVal key As String, ByVal name As String, ByVal rtb As RichTextBox, ByVal grp As GroupBox)
+        rtb.Clear()
+        grp.Text = If(key = "", "メモ", name & "のメモ")
+        Dim fPath As String = memoFolder & "\" & key & ".rtf"
+        If key <> "" AndAlso File.Exists(fPath) Then rtb.LoadFile(fPath, RichTextBoxStreamType.RichText)
+    End Sub
+
+    ' お気に入りURL：UrlFolder\<作物key>.txt（１行に１件）
+    Public Sub UrlDataReadSub(ByVal key As String, ByVal pnl As Panel, ByVal grp As GroupBox)
+        UrlCtr = LinkDataReadFunc("url", UrlFolder & "\" & key & ".txt", key, pnl, UrlIcon, UrlLabel)
+        grp.Text = "お気に入りURL" & If(UrlCtr > 0, "（" & UrlCtr & "件）", "")
+    End Sub
+
+    ' ファイルリンク：fLinkFolder\<作物key>.txt（１行に１件、ファイル又はフォルダのパス）
+    Public Sub fLinkDataReadSub(ByVal key As String, ByVal pnl As Panel, ByVal grp As GroupBox)
+        fLinkCtr = LinkDataReadFunc("file", fLinkFolder & "\" & key & ".txt", key, pnl, fLinkIcon, fLinkLabel)
+        grp.Text = "ファイルリンク" & If(fLinkCtr > 0, "（" & fLinkCtr & "件）", "")
+    End Sub
+
+    ' リンクの一覧（UTF-8）を読み、アイコンとリンクラベル（Tag にリンク先）をパネルに並べる。件数を返す
+    Private Function LinkDataReadFunc(ByVal type As String, ByVal fPath As String, ByVal key As String, ByVal pnl As Panel,
+                                      ByRef Icons() As PictureBox, ByRef Labels() As LinkLabel) As Integer
+        For n As Integer = pnl.Controls.Count - 1 To 0 Step -1
+            pnl.Controls(n).Dispose()
+        Next
+        Icons = Nothing
+        Labels = Nothing
+        If key = "" OrElse Not File.Exists(fPath) Then Return 0
+        Dim Ctr As Integer = 0
+        For Each Target As String In File.ReadAllLines(fPath, System.Text.Encoding.UTF8)
+            If Target = "" Then Continue For
+            ReDim Preserve Icons(Ctr), Labels(Ctr)
+            Dim y As Integer = 2 + CInt(Ctr * 20 * perDPIY)
+            Icons(Ctr) = New PictureBox With {.Image = GetIconFunc(type, Target), .SizeMode = PictureBoxSizeMode.Zoom,
+                                              .Bounds = New Rectangle(2, y, CInt(16 * perDPIX), CInt(16 * perDPIY))}
+            Labels(Ctr) = New LinkLabel With {.Text = If(type = "url", Target, Path.GetFileName(Target.TrimEnd("\"c, "/"c))), .Tag = Target,
+                                              .AutoSize = True, .Location = New Point(CInt(22 * perDPIX), y)}
+            pnl.Controls.Add(Icons(Ctr))
+            pnl.Controls.Add(Labels(Ctr))
+            Ctr += 1
+        Next
+        Return Ctr
+    End Function
+
+    '-----------------------------------------------------------------------
+    ' 菜園情報：基準日以前の日誌を新しい順に調べ、播種・定植・収穫・撤収の候補テキスト
+    '           （KohoHashu…、環境設定）を含む最も新しい記録の日付と経過日数を表示する
+    '-----------------------------------------------------------------------
+    Public Sub GargenInfoEditSub(ByVal key As String, ByVal grp As GroupBox, ByVal lbl As Label, ByVal baseDate As Date)
+        Dim Koho()() As String = {KohoHashu, KohoTeishoku, KohoSyukaku, KohoTesyu}
+        Dim Midasi() As String = {"播種", "定植", "収穫", "撤収"}
+        Dim Hit(3) As Date
+        grp.Text = If(key = "", "菜園情報", SakuNameGetFunc(key) & "の菜園情報")
+        lbl.Text = ""
+        If key = "" OrElse Not Directory.Exists(MyGardenPath) Then Return
+
+        Dim Tuki() As String = Directory.GetDirectories(MyGardenPath, "??????")
+        Array.Sort(Tuki)
+        Array.Reverse(Tuki)
+        For Each dPath As String In Tuki
+            Dim Files() As String = Directory.GetFiles(dPath, "????????.dat")
+            Array.Sort(Files)
+            Array.Reverse(Files)
+            For Each fPath As String In Files
+                Dim Hizuke As Date
+                If Not Date.TryParseExact(Path.GetFileNameWithoutExtension(fPath), "yyyyMMdd", Nothing, Globalization.DateTimeStyles.None, Hizuke) OrElse Hizuke > baseDate Then Continue For
+                Dim ary() As String = DiaryReadEngineFunc(Hizuke, "作物", {key})
+                If ary Is Nothing Then Continue For
+                For Each Kiroku As String In ary
+                    For k As Integer = 0 To 3
+                        For Each Word As String In Koho(k)
+                            If Hit(k) = Nothing AndAlso Word <> "" AndAlso Split(Kiroku, vbTab)(2).Contains(Word) Then Hit(k) = Hizuke
+                        Next
+                    Next
+                Next
+                If Array.IndexOf(Hit, Date.MinValue) < 0 Then Exit For
+            Next
+            If Array.IndexOf(Hit, Date.MinValue) < 0 Then Exit For
+        Next
+
+        For k As Integer = 0 To 3
+            lbl.Text &= Midasi(k) & "：" & If(Hit(k) = Nothing, "－", Hit(k).ToString("yyyy/M/d") & "（" & (baseDate.Date - Hit(k)).Days & "日経過）") & vbCrLf
+        Next
+    End Sub
+#End Region
+
+End Class
+
+'------------------------------------------------------------------
+' 入力画面とアンドゥ処理（MdUndoRedo.PreResDataSaveSub）の区分
+'------------------------------------------------------------------
+Public Enum TTabs
+    iTDIARY = 1             ' 日誌：１日分を保存
+End Enum
+
+Public Enum UndoRedoKbn
+    RowMove = 1             ' Ctrl＋ドラッグ（複写）：ドロップ先の１日分を保存
+    CropPaste = 4           ' ドラッグ（移動）：元と先の２日分を保存
+End Enum
+
+Module Md農作業入力
+    ' 2013/06/25 農作業入力項目の追加 (No.001)
+    ' Excel出力の前にフォーカスを調べる入力画面のコントロール
+    ' （0：前月のカレンダー、1：当月のカレンダー、2：直接入力のテキストボックス）。入力画面を開くまでは空のコントロール
+    Public DgvNoushigotoArray() As Control = {New Control, New Control, New Control}
+
+    ' 2013/06/25 農作業入力項目の追加 (No.001)
+    ' 入力中の文字列を確定してから出力する
+    Public Sub InputCalendarTextBoxSet(ByVal cn As Integer)
+        frmDataInput.InputEndSub(True)
+    End Sub
+End Module
