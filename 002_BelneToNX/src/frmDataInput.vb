@@ -190,7 +190,7 @@ Public Class frmDataInput
         CalPanel1.Visible = (CalenSu <> 1)
         If CalenSu = 1 Then
             CalPanel2.SetBounds(0, 0, w, h)
-        ElseIf w > h * 1.3 Then
+        ElseIf w >= h Then
             CalPanel1.SetBounds(0, 0, w \ 2 - 2, h)
             CalPanel2.SetBounds(w \ 2 + 2, 0, w - w \ 2 - 2, h)
         Else
@@ -210,6 +210,7 @@ Public Class frmDataInput
                 Dim x As Integer = CInt((i Mod 7) * cw), y As Integer = th + yh + CInt((i \ 7) * ch)
                 If i < 7 Then YobiLabel(g, i).SetBounds(x, th, CInt((i + 1) * cw) - x, yh)
                 dgvs(i).ColumnHeadersHeight = CInt(20 * perDPIY)
+                dgvs(i).RowTemplate.Height = CInt(19 * perDPIY)
                 dgvs(i).SetBounds(x, y, Math.Max(CInt((i Mod 7 + 1) * cw) - x - 1, 0), Math.Max(th + yh + CInt((i \ 7 + 1) * ch) - y - 1, 0))
             Next
             pnl.ResumeLayout()

@@ -28,13 +28,11 @@ Partial Class frmHolidayMain
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.closeBtn = New System.Windows.Forms.Button()
         Me.setBtn = New System.Windows.Forms.Button()
-        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
-        Me.ssLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Label2 = New System.Windows.Forms.Label()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.Label6 = New System.Windows.Forms.Label()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox3.SuspendLayout()
-        Me.StatusStrip1.SuspendLayout()
         Me.GroupBox4.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -114,21 +112,14 @@ Partial Class frmHolidayMain
         Me.setBtn.Text = "日曜日と祝日の一括登録"
         Me.setBtn.UseVisualStyleBackColor = True
         '
-        'StatusStrip1
+        'Label2
         '
-        Me.StatusStrip1.BackColor = System.Drawing.Color.Transparent
-        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ssLabel1})
-        Me.StatusStrip1.Location = New System.Drawing.Point(0, 532)
-        Me.StatusStrip1.Name = "StatusStrip1"
-        Me.StatusStrip1.Size = New System.Drawing.Size(950, 22)
-        Me.StatusStrip1.SizingGrip = False
-        Me.StatusStrip1.TabIndex = 11
-        Me.StatusStrip1.Text = "StatusStrip1"
-        '
-        'ssLabel1
-        '
-        Me.ssLabel1.Name = "ssLabel1"
-        Me.ssLabel1.Size = New System.Drawing.Size(0, 17)
+        Me.Label2.AutoSize = True
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.Location = New System.Drawing.Point(280, 13)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(0, 18)
+        Me.Label2.TabIndex = 2
         '
         'GroupBox4
         '
@@ -160,9 +151,9 @@ Partial Class frmHolidayMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
-        Me.ClientSize = New System.Drawing.Size(950, 554)
+        Me.ClientSize = New System.Drawing.Size(950, 536)
         Me.Controls.Add(Me.GroupBox4)
-        Me.Controls.Add(Me.StatusStrip1)
+        Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.setBtn)
         Me.Controls.Add(Me.closeBtn)
         Me.Controls.Add(Me.GroupBox3)
@@ -179,8 +170,6 @@ Partial Class frmHolidayMain
         Me.Text = "休日の登録"
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox3.ResumeLayout(False)
-        Me.StatusStrip1.ResumeLayout(False)
-        Me.StatusStrip1.PerformLayout()
         Me.GroupBox4.ResumeLayout(False)
         Me.GroupBox4.PerformLayout()
         Me.ResumeLayout(False)
@@ -194,8 +183,7 @@ Partial Class frmHolidayMain
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents closeBtn As System.Windows.Forms.Button
     Friend WithEvents setBtn As System.Windows.Forms.Button
-    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
-    Friend WithEvents ssLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
 

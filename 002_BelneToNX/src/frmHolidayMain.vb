@@ -52,7 +52,7 @@ Public Class frmHolidayMain
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
-        Nendo = ComboBox1.Text
+        Nendo = ComboBox1.SelectedItem
 
         Call CalendarDrawSub()
 
@@ -93,15 +93,15 @@ Public Class frmHolidayMain
 
     Private Sub DataGridView1_CellMouseEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellMouseEnter
 
-        ssLabel1.Text = ""
+        Label2.Text = ""
 
         If e.ColumnIndex >= 0 And e.RowIndex >= 0 Then
 
             If DataGridView1(e.ColumnIndex, e.RowIndex).Value Is Nothing Then Exit Sub      '空白セルの場合
 
-            ' ステータスバーに日付と国民の祝日名を出す
+            ' 日付と国民の祝日名を出す
             Dim wkDate As Date = CellDateFunc(e.ColumnIndex, e.RowIndex)
-            ssLabel1.Text = wkDate.ToString("yyyy/M/d") & "　" & SyukujitsuFunc(wkDate) & IIf(YasumiFunc(wkDate) = 1, "（休日）", "")
+            Label2.Text = wkDate.ToString("yyyy/M/d") & "　" & SyukujitsuFunc(wkDate) & IIf(YasumiFunc(wkDate) = 1, "（休日）", "")
 
         End If
 
@@ -159,6 +159,9 @@ Public Class frmHolidayMain
                 .BackColor = IIf(SyukujitsuFunc(wkDate) <> "", ColorTranslator.FromHtml("#AAFFAA"), Color.White)
                 .ForeColor = DataGridView1.Columns(Col).HeaderCell.Style.ForeColor
             End If
+            ' 選択表示で色が隠れないようにする
+            .SelectionBackColor = .BackColor
+            .SelectionForeColor = .ForeColor
         End With
 
     End Sub
@@ -208,6 +211,7 @@ Public Class frmHolidayMain
                 For Col As Integer = 0 To .ColumnCount - 1
                     .Item(Col, Month).Value = Nothing
                     .Item(Col, Month).Style.BackColor = Color.White
+                    .Item(Col, Month).Style.SelectionBackColor = Color.White
                 Next
 
                 ' 1日の列（日曜 = 0）から月末まで

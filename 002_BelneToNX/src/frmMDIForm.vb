@@ -48,6 +48,8 @@ Friend Class frmMDIForm
 
         ' The first view opens inside Load, so the saved window bounds are applied before the form
         ' is first shown.
+        ' The MDI client area is laid out first, so the first view opens maximized at its full size.
+        LayoutEngine.Layout(Me, New LayoutEventArgs(Me, ""))
         ViewOpenSub(CurrentView)
     End Sub
 

@@ -1,6 +1,9 @@
 Imports System.Reflection
 Imports BelneTo.NX
 
+' The program keeps its state in module globals, so the tests run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Shared set-up of the tests: a new, empty data folder, then the start-up's own steps
 ''' (My.MyApplication) that make the paths, the settings and the XML files, as a first start does.
@@ -24,5 +27,16 @@ Friend Module TestEnv
             GetType(BelneTo.NX.My.MyApplication).GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(app, Nothing)
         Next
         SekkiZasetuInitSub()
+        perDPIX = 1 : perDPIY = 1
+        With New TALNOREL_ClassLibrary.BaseColorComp(BaseColor, "render")
+            BaseColor = .BaseColorPro
+            BaseMiddleColor = .BaseMiddleColorPro
+            BaseMiddleColor2 = .BaseMiddleColor2Pro
+            BaseLightColor = .BaseLightColorPro
+        End With
+        ' A day off of this year, so the main window's start-up reminder does not stop a test.
+        Dim day As Xml.XmlElement = xmlHoDoc.CreateElement("休日")
+        day.SetAttribute("date", Today.ToString("yyyy") & "/1/1")
+        xmlHoDoc.DocumentElement.AppendChild(day)
     End Sub
 End Module
