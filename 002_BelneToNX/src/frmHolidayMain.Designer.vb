@@ -27,7 +27,6 @@ Partial Class frmHolidayMain
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.closeBtn = New System.Windows.Forms.Button()
-        Me.setBtn = New System.Windows.Forms.Button()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.Label6 = New System.Windows.Forms.Label()
@@ -102,16 +101,6 @@ Partial Class frmHolidayMain
         Me.closeBtn.Text = "閉じる"
         Me.closeBtn.UseVisualStyleBackColor = True
         '
-        'setBtn
-        '
-        Me.setBtn.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.setBtn.Location = New System.Drawing.Point(587, 500)
-        Me.setBtn.Name = "setBtn"
-        Me.setBtn.Size = New System.Drawing.Size(170, 26)
-        Me.setBtn.TabIndex = 10
-        Me.setBtn.Text = "日曜日と祝日の一括登録"
-        Me.setBtn.UseVisualStyleBackColor = True
-        '
         'Label2
         '
         Me.Label2.AutoSize = True
@@ -144,8 +133,7 @@ Partial Class frmHolidayMain
         Me.Label6.Text = "年度ごとに、休日を登録することができます。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) &
             "(1)最初に左上のコンボボックスから年度を選択して下さい。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) &
             "(2)日付をクリックすると休日の登録と解除が切り替わります。休日は赤、未登録の国民の祝日は緑で表示されます。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) &
-            "(3)「日曜日と祝日の一括登録」ボタンを押すと、その年の日曜日と国民の祝日をまとめて休日に登録します。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) &
-            "(4)保存は自動的に行われますので保存操作を意識する必要はありません。"
+            "(3)保存は自動的に行われますので保存操作を意識する必要はありません。"
         '
         'frmHolidayMain
         '
@@ -154,7 +142,6 @@ Partial Class frmHolidayMain
         Me.ClientSize = New System.Drawing.Size(950, 536)
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.setBtn)
         Me.Controls.Add(Me.closeBtn)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.Label1)
@@ -182,7 +169,6 @@ Partial Class frmHolidayMain
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents closeBtn As System.Windows.Forms.Button
-    Friend WithEvents setBtn As System.Windows.Forms.Button
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Label6 As System.Windows.Forms.Label

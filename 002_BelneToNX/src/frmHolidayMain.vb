@@ -58,22 +58,6 @@ Public Class frmHolidayMain
 
     End Sub
 
-    ' 日曜日と国民の祝日をまとめて休日に登録する（登録済みの休日はそのまま）
-    Private Sub setBtn_Click(sender As Object, e As EventArgs) Handles setBtn.Click
-
-        Dim wkDate As New Date(Nendo, 1, 1)
-
-        Do While wkDate.Year = Nendo
-            If wkDate.DayOfWeek = DayOfWeek.Sunday OrElse SyukujitsuFunc(wkDate) <> "" Then
-                Call HolidaySetSub(wkDate, True)
-            End If
-            wkDate = wkDate.AddDays(1)
-        Loop
-
-        Call CalendarDrawSub()
-
-    End Sub
-
     Private Sub closeBtn_Click(sender As Object, e As EventArgs) Handles closeBtn.Click
 
         Me.Close()

@@ -52,7 +52,7 @@ Public Class HolidayTests
     End Sub
 
     <Fact>
-    Public Sub ClickingDayCellsTogglesAndBulkSetMarksSundaysAndNationalHolidays()
+    Public Sub ClickingDayCellsToggles()
         ' 2032/1/1 is a Thursday: row 0 (January), column 4.
         Dim d As New Date(2032, 1, 1), col As Integer = d.DayOfWeek
         Using f As New frmHolidayMain
@@ -66,13 +66,7 @@ Public Class HolidayTests
             Assert.Equal(0, YasumiFunc(d))
             f.DayClickSub(col - 1, 0)          ' the blank cell before the 1st does nothing
             Assert.Equal(0, YasumiFunc(d.AddDays(-1)))
-            f.setBtn.PerformClick()
-            Assert.Equal(1, YasumiFunc(d))                 ' 元日
-            Assert.Equal(1, YasumiFunc(#1/4/2032#))        ' a Sunday
-            Assert.Equal(1, YasumiFunc(#1/12/2032#))       ' 成人の日
-            Assert.Equal(0, YasumiFunc(#1/5/2032#))
             f.Close()
         End Using
-        Assert.True(InFile("2032/1/12"))
     End Sub
 End Class
