@@ -1462,7 +1462,7 @@ Public Class frm菜園Layout
     ''' The overlay does not follow scrolling, so the edit is cancelled.
     ''' </summary>
     Private Sub DataGridView2_Scroll(sender As Object, e As ScrollEventArgs) Handles DataGridView2.Scroll
-        If TextBox1.Visible Then Call doEnterCancelSub("cancel")
+        If LoadSw AndAlso TextBox1.Visible Then Call doEnterCancelSub("cancel")
     End Sub
 
 
