@@ -559,6 +559,8 @@ Public Class frmListView
                 ' The next day's block starts right after the rows used so far.
                 iPos = DataGridView1.RowCount
             Next
+            ' Mono does not widen the date column to the dates filled in above by itself, so it is sized here.
+            DataGridView1.AutoResizeColumn(0, DataGridViewAutoSizeColumnMode.DisplayedCellsExceptHeader)
 
             Try
                 ' The saved scroll row may not exist after the rebuild has fewer rows. The

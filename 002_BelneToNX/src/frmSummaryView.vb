@@ -192,7 +192,7 @@ Public Class frmSummaryView
             If Me.DataGridView1.Rows(e.RowIndex).HeaderCell.Value <> "" Then
                 Call TopLineDrawSub(e, wBasePen)
             End If
-            Call PaintPartSub(e, Not DataGridViewPaintParts.ContentForeground)
+            Call PaintPartSub(e, Not (DataGridViewPaintParts.Background Or DataGridViewPaintParts.Border Or DataGridViewPaintParts.ContentBackground))
             e.Handled = True
         Else
             ' The plot's first row holds the date cells. A cell with a value is a date cell; an

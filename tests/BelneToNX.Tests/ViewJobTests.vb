@@ -1,0 +1,81 @@
+Imports System.Reflection
+Imports BelneTo.NX
+
+''' <summary>
+''' The list, schedule and summary views with diary entries made through the program's own diary
+''' calls, the schedule view's drag of an entry, and the list view's Excel output.
+''' </summary>
+Public Class ViewJobTests
+    Public Sub New()
+        TestEnv.Init()
+    End Sub
+
+    Private ReadOnly Property Mdi As frmMDIForm
+        Get
+            Return BelneTo.NX.My.MyProject.Forms.frmMDIForm
+        End Get
+    End Property
+
+    ' A control's protected On… method, which raises the event as the user's action does.
+    Private Shared Sub Raise(target As Object, name As String, e As EventArgs)
+        target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
+    End Sub
+
+    ' The values of column col (all columns when -1) of a grid.
+    Private Shared Function Values(g As DataGridView, Optional col As Integer = -1) As Object()
+        Return g.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell).Where(Function(c) col < 0 OrElse c.ColumnIndex = col)).Select(Function(c) c.Value).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub ListViewShowsAnEntryOfTheSelectedCrop()
+        DiaryAddSub("00003", Today, "リスト確認", 0)
+        CurNodeKey = "00003" : CurDate = Today
+        Mdi.Show()
+        Mdi.ViewOpenSub(2)
+        Assert.Contains("リスト確認", Values(BelneTo.NX.My.MyProject.Forms.frmListView.DataGridView1))
+    End Sub
+
+    <Fact>
+    Public Sub ScheduleViewMovesAnEntryByDrag()
+        DiaryAddSub("00002", Today.AddDays(1), "ドラッグ確認", 0)
+        Mdi.Show()
+        Mdi.ViewOpenSub(3)
+        ' Columns: three past bins, then one per day from today, so today + 1 is column 4.
+        Dim g As DataGridView = BelneTo.NX.My.MyProject.Forms.frmScheduleView.DataGridView1
+        Dim row As Integer = Array.IndexOf(Values(g, 4), "○ドラッグ確認")
+        Dim src As Rectangle = g.GetCellDisplayRectangle(4, row, False), dst As Rectangle = g.GetCellDisplayRectangle(5, row, False)
+        ' Pressed on the entry, dropped on the next day of the same crop: added there, deleted here.
+        Raise(g, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, src.X + 5, src.Y + 5, 0))
+        Dim p As Point = g.PointToScreen(New Point(dst.X + 5, dst.Y + 5))
+        Raise(g, "OnDragDrop", New DragEventArgs(New DataObject(""), 0, p.X, p.Y, DragDropEffects.Move, DragDropEffects.Move))
+        Assert.Null(DiaryReadEngineFunc(Today.AddDays(1), "作物", {"00002"}))
+        Assert.Contains("00002" & vbTab & "0" & vbTab & "ドラッグ確認", DiaryReadEngineFunc(Today.AddDays(2), "作物", {"00002"})(0))
+        Assert.Contains("○ドラッグ確認", Values(g, 5))
+    End Sub
+
+    <Fact>
+    Public Sub SummaryViewShowsAnEntryUnderItsCrop()
+        DiaryAddSub("00003", Today.AddDays(3), "サマリー確認", 0)
+        Mdi.Show()
+        Mdi.ViewOpenSub(6)
+        Dim g As DataGridView = BelneTo.NX.My.MyProject.Forms.frmSummaryView.DataGridView1
+        ' The crop's row holds the dates, the rows below it the entries.
+        Dim i As Integer = Array.IndexOf(Values(g), "○サマリー確認")
+        Assert.True(i >= 0)
+        Assert.Equal("きゅうり", g.Rows(i \ g.ColumnCount - 1).HeaderCell.Value)
+    End Sub
+
+    <Fact>
+    Public Sub ExcelOutputOfTheListViewHoldsAnEntry()
+        Dim file As String = IO.Path.GetTempPath() & "徒然MyGarden.xls"
+        IO.File.Delete(file)
+        DiaryAddSub("00003", Today, "エクセル確認", 0)
+        CurNodeKey = "00003" : CurDate = Today
+        Mdi.Show()
+        Mdi.ViewOpenSub(2)
+        Raise(Mdi.ToolStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(Mdi.tsExcel))
+        Dim text As String = IO.File.ReadAllText(file)
+        Assert.StartsWith("【　リストビュー　】", text.TrimStart(ChrW(&HFEFF)))
+        Assert.Contains("エクセル確認", text)
+    End Sub
+End Class
