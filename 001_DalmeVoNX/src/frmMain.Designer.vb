@@ -48,7 +48,7 @@ Partial Class frmMain
         Me.BaseLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.BaseLabel.Location = New System.Drawing.Point(8, 53)
         Me.BaseLabel.Name = "BaseLabel"
-        Me.BaseLabel.Size = New System.Drawing.Size(152, 16)
+        Me.BaseLabel.Size = New System.Drawing.Size(152, 17)
         Me.BaseLabel.TabIndex = 53
         Me.BaseLabel.Text = "BaseLabel"
         Me.BaseLabel.Visible = False

@@ -224,6 +224,8 @@ Public Class frmMain
             DataGridView1(lp1).Cursor = Cursors.Hand
             DataGridView1(lp1).AllowUserToResizeColumns = False
             DataGridView1(lp1).AllowUserToResizeRows = False
+            ' 新規行は作らない（Mono は新規行のセルの値を表示しない）
+            DataGridView1(lp1).AllowUserToAddRows = False
 
             DataGridView1(lp1).ShowCellToolTips = False
 
@@ -250,6 +252,8 @@ Public Class frmMain
 
             '行ヘッダー(行番号)の非表示化
             DataGridView1(lp1).RowHeadersVisible = False
+            ' 列の幅を Fill で割り付け直す（Mono は行ヘッダーを消しても再計算しない）
+            DataGridView1(lp1).PerformLayout()
 
             '行の基本フォント
             DataGridView1(lp1).RowsDefaultCellStyle.Font = New Font("Arial", 9)
