@@ -25,7 +25,7 @@ Module MdClipboard
         Try
             Dim data As IDataObject = GetDataObject()
             If data.GetDataPresent(DataFormats.Text) = True Then
-                ret = CStr(data.GetData(DataFormats.Text))
+                ret = CStr(data.GetData(DataFormats.UnicodeText))
             Else
                 ret = ""
             End If

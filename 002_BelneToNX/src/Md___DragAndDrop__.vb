@@ -141,7 +141,7 @@ Module Md日誌のDragAndDrop操作
             '2022/05/14
             Call UndoDataSaveSub(CInt(UndoRedoKbn.CropPaste), CDate(yyyymmdd(gIdx, dragDGVIndex)), CDate(yyyymmdd(gIdx2, dateIdx)))
         Else
-            Call UndoDataSaveSub(CInt(UndoRedoKbn.RowMove), CDate(yyyymmdd(gIdx, dateIdx)), Date.MinValue)
+            Call UndoDataSaveSub(CInt(UndoRedoKbn.RowMove), CDate(yyyymmdd(gIdx2, dateIdx)), Date.MinValue)
         End If
     End Sub
 
