@@ -10,7 +10,7 @@ Module MdClipboard
         Dim ret As Boolean
         Try
             Dim data As IDataObject = GetDataObject()
-            ret = data.GetDataPresent(DataFormats.Text)
+            ret = data IsNot Nothing AndAlso data.GetDataPresent(DataFormats.Text)
         Catch ex As Exception
             ret = False
             MsgBox("クリップボードの内容チェックが異常終了しました", CType(MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, MsgBoxStyle), "徒然MyGarden.NX")
