@@ -57,6 +57,16 @@ Partial Class frmDataInput
         Me.csClass = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.csCancel = New System.Windows.Forms.ToolStripMenuItem()
+        Me.WeatherBtn = New System.Windows.Forms.Button()
+        Me.ContextMenuStrip2 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.csComment = New System.Windows.Forms.ToolStripMenuItem()
+        Me.csTrimming = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenuStrip3 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.csLinkPaste = New System.Windows.Forms.ToolStripMenuItem()
+        Me.csLinkDelete = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenuStrip4 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.csBullet = New System.Windows.Forms.ToolStripMenuItem()
+        Me.csMemoViewer = New System.Windows.Forms.ToolStripMenuItem()
         Me.Panel1.SuspendLayout()
         Me.Panel5.SuspendLayout()
         Me.SplitContainer1.Panel1.SuspendLayout()
@@ -78,6 +88,7 @@ Partial Class frmDataInput
         '
         'Panel1
         '
+        Me.Panel1.Controls.Add(Me.WeatherBtn)
         Me.Panel1.Controls.Add(Me.Panel5)
         Me.Panel1.Controls.Add(Me.Label4)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
@@ -148,6 +159,16 @@ Partial Class frmDataInput
         Me.RedoBtn.Size = New System.Drawing.Size(95, 25)
         Me.RedoBtn.Text = "やり直し"
         Me.ToolTip1.SetToolTip(Me.RedoBtn, "元に戻した操作をやり直す（リドゥ）")
+        '
+        'WeatherBtn
+        '
+        Me.WeatherBtn.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.WeatherBtn.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.WeatherBtn.Location = New System.Drawing.Point(888, 5)
+        Me.WeatherBtn.Name = "WeatherBtn"
+        Me.WeatherBtn.Size = New System.Drawing.Size(104, 25)
+        Me.WeatherBtn.Text = "お天気の入力"
+        Me.ToolTip1.SetToolTip(Me.WeatherBtn, "選んだ日のお天気と気温を入力する")
         '
         'SplitContainer1
         '
@@ -260,6 +281,7 @@ Partial Class frmDataInput
         'RichTextBox1
         '
         Me.RichTextBox1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.RichTextBox1.ContextMenuStrip = Me.ContextMenuStrip4
         Me.RichTextBox1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.RichTextBox1.ImeMode = System.Windows.Forms.ImeMode.Hiragana
         Me.RichTextBox1.Name = "RichTextBox1"
@@ -280,6 +302,7 @@ Partial Class frmDataInput
         '
         Me.Panel2.AllowDrop = True
         Me.Panel2.AutoScroll = True
+        Me.Panel2.ContextMenuStrip = Me.ContextMenuStrip3
         Me.Panel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel2.Name = "Panel2"
         '
@@ -297,6 +320,7 @@ Partial Class frmDataInput
         '
         Me.Panel3.AllowDrop = True
         Me.Panel3.AutoScroll = True
+        Me.Panel3.ContextMenuStrip = Me.ContextMenuStrip3
         Me.Panel3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel3.Name = "Panel3"
         '
@@ -345,6 +369,33 @@ Partial Class frmDataInput
         '
         Me.csCancel.Name = "csCancel"
         Me.csCancel.Text = "キャンセル"
+        '
+        'ContextMenuStrip2（写真）
+        '
+        Me.ContextMenuStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.csComment, Me.csTrimming})
+        Me.ContextMenuStrip2.Name = "ContextMenuStrip2"
+        Me.csComment.Name = "csComment"
+        Me.csComment.Text = "コメントの入力"
+        Me.csTrimming.Name = "csTrimming"
+        Me.csTrimming.Text = "トリミング"
+        '
+        'ContextMenuStrip3（お気に入りURL・ファイルリンク）
+        '
+        Me.ContextMenuStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.csLinkPaste, Me.csLinkDelete})
+        Me.ContextMenuStrip3.Name = "ContextMenuStrip3"
+        Me.csLinkPaste.Name = "csLinkPaste"
+        Me.csLinkPaste.Text = "ファイルの貼り付け"
+        Me.csLinkDelete.Name = "csLinkDelete"
+        Me.csLinkDelete.Text = "リンクの削除"
+        '
+        'ContextMenuStrip4（メモ）
+        '
+        Me.ContextMenuStrip4.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.csBullet, Me.csMemoViewer})
+        Me.ContextMenuStrip4.Name = "ContextMenuStrip4"
+        Me.csBullet.Name = "csBullet"
+        Me.csBullet.Text = "箇条書き"
+        Me.csMemoViewer.Name = "csMemoViewer"
+        Me.csMemoViewer.Text = "メモビューアで開く"
         '
         'frmDataInput
         '
@@ -418,4 +469,14 @@ Partial Class frmDataInput
     Friend WithEvents csClass As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents csCancel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WeatherBtn As System.Windows.Forms.Button
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents csComment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents csTrimming As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents csLinkPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents csLinkDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip4 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents csBullet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents csMemoViewer As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -16,6 +16,8 @@ Public Class frmDataInput
     Dim CalTitle(1) As Label                ' カレンダーの年月
     Dim YobiLabel(1, 6) As Label            ' 曜日の見出し
     Dim SelDate As Date                     ' 写真を表示している日付
+    Dim MemoBullet As Integer               ' メモの箇条書きの種類（setBulletNumberingSub の 0～7）
+    Dim PicIdx As Integer                   ' 右クリックした写真の番号
     Private WithEvents TBox As TextBox      ' 直接入力用（frmMDIForm の上に浮かべる）
 
     Public Sub New()
@@ -86,8 +88,11 @@ Public Class frmDataInput
         SplitContainer3.BackColor = BaseMiddleColor2
         CalPanel1.BackColor = BaseMiddleColor
         CalPanel2.BackColor = BaseMiddleColor
-        RichTextBox1.BackColor = BaseMiddleColor2
-        RichTextBox1.ReadOnly = True
+        RichTextBox1.BackColor = If(MemoBGChangeFlag, BaseMiddleColor2, SystemColors.Window)
+        RichTextBox1.Font = New Font(MemoFontName, MemoFontSize)
+        For Each s As String In {"なし", "・", "1)", "(1)", "1.", "a)", "(a)", "a."}
+            csBullet.DropDownItems.Add(s)
+        Next
         Label4.Text = ""
 
         frmMDIForm.ssLabel2.Text = ""
@@ -101,6 +106,9 @@ Public Class frmDataInput
         InputAreaReadySub(TBox)
         DgvNoushigotoArray = New Control() {CalPanel1, CalPanel2, TBox}
         PhotoControlArrayDefineSub(Panel4)
+        For Each pb As PictureBox In PicBox1
+            AddHandler pb.MouseUp, AddressOf PicBox1_MouseUp
+        Next
         AddHandler SplitContainer2.Panel1.Resize, AddressOf CalPanel_Resize
 
         UndoBtn.Enabled = (UndoCtr > 0)
@@ -140,6 +148,7 @@ Public Class frmDataInput
 
     Private Sub frmDataInput_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         InputEndSub(True)
+        MemoDataSaveSub()
     End Sub
 
     Private Sub frmDataInput_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
@@ -385,13 +394,20 @@ Public Class frmDataInput
 
     Private Sub DGView_DragOver(sender As Object, e As DragEventArgs)
         Dim dgv As DataGridView = sender
-        doDragOverSub(e, dgv)
+        ' エクスプローラからのファイル（写真）は複写、それ以外は記録のドラッグ
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            e.Effect = If(CurNodeKey = "", DragDropEffects.None, DragDropEffects.Copy)
+        Else
+            doDragOverSub(e, dgv)
+        End If
     End Sub
 
     Private Sub DGView_DragDrop(sender As Object, e As DragEventArgs)
         Dim dgv As DataGridView = sender
         Dim DateIdx As Integer = CInt(dgv.Name.Substring(8))
-        If doDrop1(dgv, DateIdx) Then
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            PhotoAddSub(dgv, CType(e.Data.GetData(DataFormats.FileDrop), String())(0))
+        ElseIf doDrop1(dgv, DateIdx) Then
             DragDataDeleteSub(dgv, DateIdx)
             CalendarEditSub()
         End If
@@ -522,12 +538,11 @@ Public Class frmDataInput
     '-----------------------------------------------------------------------
     Public Sub tNodeSelectSub(ByVal node As TreeNode)
         If node Is Nothing Then Return
+        MemoDataSaveSub()
         TreeViewSelectSub(TreeView1, node, Label4)
         MemoDataReadSub(CurNodeKey, CurNodeText, RichTextBox1, GroupBox3)
-        UrlDataReadSub(CurNodeKey, Panel2, GroupBox1)
-        UrlAddHandleSub()
-        fLinkDataReadSub(CurNodeKey, Panel3, GroupBox2)
-        fLinkAddHandleSub()
+        RichTextBox1.ReadOnly = (CurNodeKey = "")
+        LinkDispSub()
         GargenInfoEditSub(CurNodeKey, GroupBox5, InfoLabel, Today)
         PhotoDrawSub(SelDate, CurNodeKey, Panel4, GroupBox4, ToolTip1)
     End Sub
@@ -581,7 +596,12 @@ Public Class frmDataInput
         rtb.Clear()
         grp.Text = If(key = "", "メモ", name & "のメモ")
         Dim fPath As String = memoFolder & "\" & key & ".rtf"
-        If key <> "" AndAlso File.Exists(fPath) Then rtb.LoadFile(fPath, RichTextBoxStreamType.RichText)
+        Dim Rtf As String = If(key <> "" AndAlso File.Exists(fPath), File.ReadAllText(fPath), "")
+        If Rtf <> "" Then rtb.Rtf = Rtf
+        ' 箇条書き：保存した段落番号（PnRtf）の種類を設定し直す（段落番号を読まない RichTextBox もあるため）
+        MemoBullet = Array.FindLastIndex(PnRtf, Function(pn) Rtf.Contains(pn))
+        setBulletNumberingSub(rtb, MemoBullet, 1)
+        rtb.Modified = False
     End Sub
 
     ' お気に入りURL：UrlFolder\<作物key>.txt（１行に１件）
@@ -660,6 +680,205 @@ Public Class frmDataInput
         For k As Integer = 0 To 3
             lbl.Text &= Midasi(k) & "：" & If(Hit(k) = Nothing, "－", Hit(k).ToString("yyyy/M/d") & "（" & (baseDate.Date - Hit(k)).Days & "日経過）") & vbCrLf
         Next
+    End Sub
+#End Region
+
+#Region "メモ・リンク・写真・お天気"
+    ' メモの箇条書きの段落番号（RTF の \pn。添字は setBulletNumberingSub の種類：・、1)、(1)、1.、a)、(a)、a.）
+    Private ReadOnly PnRtf() As String = {"", "{\*\pn\pnlvlblt{\pntxtb\'B7}}",
+        "{\*\pn\pnlvlbody\pndec{\pntxta)}}", "{\*\pn\pnlvlbody\pndec{\pntxtb(}{\pntxta)}}", "{\*\pn\pnlvlbody\pndec{\pntxta.}}",
+        "{\*\pn\pnlvlbody\pnlcltr{\pntxta)}}", "{\*\pn\pnlvlbody\pnlcltr{\pntxtb(}{\pntxta)}}", "{\*\pn\pnlvlbody\pnlcltr{\pntxta.}}"}
+
+    ' メモの保存：変更があれば memoFolder\<作物key>.rtf に、箇条書きを段落番号として書く。
+    ' 　本文から書く（ASCII 以外と \{} は \uN?、改行は \par）：Mono の RichTextBox.Rtf は日本語を正しく書かないため
+    Friend Sub MemoDataSaveSub()
+        If CurNodeKey = "" OrElse Not RichTextBox1.Modified Then Return
+        Dim Rtf As New System.Text.StringBuilder("{\rtf1\ansi\pard" & PnRtf(MemoBullet) & "\ql ")
+        For Each c As Char In RichTextBox1.Text
+            Rtf.Append(If(c = vbLf, "\par ", If(AscW(c) > 127 OrElse "\{}".Contains(c), "\u" & (AscW(c) - If(AscW(c) > 32767, 65536, 0)) & "?", c)))
+        Next
+        Directory.CreateDirectory(memoFolder)
+        File.WriteAllText(memoFolder & "\" & CurNodeKey & ".rtf", Rtf.Append("}").ToString)
+        RichTextBox1.Modified = False
+    End Sub
+
+    Private Sub RichTextBox1_Leave(sender As Object, e As EventArgs) Handles RichTextBox1.Leave
+        MemoDataSaveSub()
+    End Sub
+
+    Private Sub ContextMenuStrip4_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip4.Opening
+        csBullet.Enabled = Not RichTextBox1.ReadOnly
+        Dim Cur As Integer = If(getBulletNumbering(RichTextBox1) = 0, 0, MemoBullet)
+        For t As Integer = 0 To 7
+            CType(csBullet.DropDownItems(t), ToolStripMenuItem).Checked = (t = Cur)
+        Next
+    End Sub
+
+    Private Sub csBullet_DropDownItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles csBullet.DropDownItemClicked
+        MemoBullet = csBullet.DropDownItems.IndexOf(e.ClickedItem)
+        setBulletNumberingSub(RichTextBox1, MemoBullet, 1)
+        RichTextBox1.Modified = True
+    End Sub
+
+    ' メモビューア：分類の作物は分類キーと作物キー、分類直下は作物キーだけを渡す（リストビューと同じ）
+    Private Sub csMemoViewer_Click(sender As Object, e As EventArgs) Handles csMemoViewer.Click
+        Dim node As TreeNode = TreeView1.SelectedNode
+        If CurNodeKey = "" Then
+            MemoViewerSub(Me, RichTextBox1, "", "")
+        ElseIf node.Parent.Tag = "Root" Then
+            MemoViewerSub(Me, RichTextBox1, CurNodeKey, "")
+        Else
+            MemoViewerSub(Me, RichTextBox1, node.Parent.Tag.ToString.Substring(2), CurNodeKey)
+        End If
+    End Sub
+
+    ' お気に入りURL・ファイルリンクの表示（クリックで開く、右クリックで削除）
+    Private Sub LinkDispSub()
+        UrlDataReadSub(CurNodeKey, Panel2, GroupBox1)
+        UrlAddHandleSub()
+        fLinkDataReadSub(CurNodeKey, Panel3, GroupBox2)
+        fLinkAddHandleSub()
+        For Each lbl As LinkLabel In If(UrlLabel, {}).Concat(If(fLinkLabel, {}))
+            lbl.ContextMenuStrip = ContextMenuStrip3
+        Next
+    End Sub
+
+    ' リンクの追加（Add）又は削除：folder\<作物key>.txt（UTF-8、１行に１件）を書き直して表示する
+    Friend Sub LinkWriteSub(ByVal folder As String, ByVal Target As String, ByVal Add As Boolean)
+        If CurNodeKey = "" OrElse Target = "" Then Return
+        Directory.CreateDirectory(folder)
+        Dim fPath As String = folder & "\" & CurNodeKey & ".txt"
+        Dim Lines As New List(Of String)(If(File.Exists(fPath), File.ReadAllLines(fPath, System.Text.Encoding.UTF8), {}))
+        If Add Then Lines.Add(Target) Else Lines.Remove(Target)
+        File.WriteAllLines(fPath, Lines, System.Text.Encoding.UTF8)
+        LinkDispSub()
+    End Sub
+
+    ' ドロップ：URL（ブラウザから）はお気に入りURL、ファイル１つはファイルリンクに加える
+    Private Sub Panel2_Panel3_DragOver(sender As Object, e As DragEventArgs) Handles Panel2.DragOver, Panel3.DragOver
+        e.Effect = If(CurNodeKey <> "" AndAlso (e.Data.GetDataPresent("UniformResourceLocator") OrElse e.Data.GetDataPresent(DataFormats.FileDrop)), DragDropEffects.Link, DragDropEffects.None)
+    End Sub
+
+    Private Sub Panel2_Panel3_DragDrop(sender As Object, e As DragEventArgs) Handles Panel2.DragDrop, Panel3.DragDrop
+        If e.Data.GetDataPresent("UniformResourceLocator") Then
+            LinkWriteSub(UrlFolder, CStr(e.Data.GetData(DataFormats.Text)), True)
+        ElseIf e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            LinkWriteSub(fLinkFolder, CType(e.Data.GetData(DataFormats.FileDrop), String())(0), True)
+        End If
+    End Sub
+
+    Private Sub ContextMenuStrip3_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip3.Opening
+        csLinkDelete.Enabled = TypeOf ContextMenuStrip3.SourceControl Is LinkLabel
+        csLinkPaste.Enabled = (CurNodeKey <> "" AndAlso ClipboardGetFile() <> "")
+    End Sub
+
+    Private Sub ContextMenuStrip3_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles ContextMenuStrip3.ItemClicked
+        Dim src As Control = ContextMenuStrip3.SourceControl
+        ContextMenuStrip3.Close()
+        If e.ClickedItem Is csLinkPaste Then
+            LinkWriteSub(fLinkFolder, ClipboardGetFile(), True)
+        Else
+            LinkWriteSub(If(src.Parent Is Panel2, UrlFolder, fLinkFolder), src.Tag, False)
+        End If
+    End Sub
+
+    ' 写真の追加：日付にドロップされた画像ファイルを ImageFolder\yyyyMMdd\<作物key>\ に複写し、その日の写真を表示する
+    Friend Sub PhotoAddSub(ByVal dgv As DataGridView, ByVal fPath As String)
+        If Array.IndexOf({".jpg", ".bmp", ".gif", ".png"}, LCase(Path.GetExtension(fPath))) < 0 Then
+            frmMDIForm.ssLabel3.Text = "写真（jpg、bmp、gif、png）のファイルをドロップして下さい"
+            Return
+        End If
+        Dim dPath As String = ImageFolder & "\" & GridDateFunc(dgv).ToString("yyyyMMdd") & "\" & CurNodeKey
+        Directory.CreateDirectory(dPath)
+        File.Copy(fPath, dPath & "\" & Path.GetFileName(fPath), True)
+        SelDate = Nothing
+        InputCellSetSub(dgv, -1)
+    End Sub
+
+    Private Sub PicBox1_MouseUp(sender As Object, e As MouseEventArgs)
+        If (e.Button And MouseButtons.Right) = MouseButtons.Right Then
+            PicIdx = CInt(Strings.Right(sender.Name, 3))
+            ContextMenuStrip2.Show(sender, e.Location)
+        End If
+    End Sub
+
+    ' 写真のメニュー：コメントは写真の Exif に、トリミングは別名（_trim.jpg）の写真として保存する
+    Private Sub ContextMenuStrip2_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles ContextMenuStrip2.ItemClicked
+        ContextMenuStrip2.Close()
+        If e.ClickedItem Is csComment Then
+            Using fm As New frmComment With {.ImageLink = picImage(PicIdx), .FileNameLink = picPath(PicIdx)}
+                fm.ShowDialog(frmMDIForm)
+                If fm.UpdateFlagLink Then PhotoSaveSub(File.ReadAllBytes(picPath(PicIdx)), fm.ImageLink, picPath(PicIdx))
+            End Using
+        Else
+            Using fm As New frmTrimming With {.imageLink = picImage(PicIdx)}, ms As New MemoryStream
+                fm.ShowDialog(frmMDIForm)
+                If fm.updateLink Then
+                    fm.imageLink.Save(ms, Imaging.ImageFormat.Jpeg)
+                    PhotoSaveSub(ms.ToArray, picImage(PicIdx), Path.ChangeExtension(picPath(PicIdx), Nothing) & "_trim.jpg")
+                End If
+            End Using
+        End If
+        PhotoDrawSub(SelDate, CurNodeKey, Panel4, GroupBox4, ToolTip1)
+    End Sub
+
+    '-----------------------------------------------------------------------
+    ' 写真（JPEG）の保存：tagImg の Exif 情報を APP1 に書き直す（GDI+ の保存で Exif が落ちる環境でも残すため）。
+    '   TIFF 形式：IFD0 は画像の情報、Exif IFD（タグ 34665 で指す）は撮影情報とコメント。JPEG 以外はそのまま書く
+    '-----------------------------------------------------------------------
+    Friend Sub PhotoSaveSub(ByVal jpg() As Byte, ByVal tagImg As Image, ByVal fPath As String)
+        Dim Ifd()() As Imaging.PropertyItem = {
+            tagImg.PropertyItems.Where(Function(p) p.Id >= 256 AndAlso p.Id < 532 AndAlso Array.IndexOf({273, 279, 513, 514}, p.Id) < 0).OrderBy(Function(p) p.Id).ToArray,
+            tagImg.PropertyItems.Where(Function(p) p.Id >= 33434 AndAlso p.Id < 42240 AndAlso Array.IndexOf({34665, 34853, 40965}, p.Id) < 0).OrderBy(Function(p) p.Id).ToArray}
+        Dim Tiff As New MemoryStream, Data As New MemoryStream, bw As New BinaryWriter(Tiff)
+        Dim DataPos As Integer = 8 + 6 + 12 * (Ifd(0).Length + 1) + 6 + 12 * Ifd(1).Length
+        bw.Write(&H2A4949) : bw.Write(8)                    ' "II*" と IFD0 の位置
+        For k As Integer = 0 To 1
+            bw.Write(CShort(Ifd(k).Length + 1 - k))
+            For Each p As Imaging.PropertyItem In Ifd(k)
+                bw.Write(CUShort(p.Id)) : bw.Write(p.Type)
+                bw.Write(p.Value.Length \ {1, 1, 2, 4, 8, 1, 1, 2, 4, 8, 4, 8}(p.Type - 1))
+                If p.Value.Length <= 4 Then
+                    bw.Write(p.Value) : bw.Write(New Byte(3 - p.Value.Length) {})
+                Else
+                    bw.Write(DataPos + CInt(Data.Length)) : Data.Write(p.Value, 0, p.Value.Length) : Data.SetLength(((Data.Length + 1) \ 2) * 2) : Data.Position = Data.Length
+                End If
+            Next
+            If k = 0 Then bw.Write(34665US) : bw.Write(4S) : bw.Write(1) : bw.Write(8 + 6 + 12 * (Ifd(0).Length + 1))
+            bw.Write(0)
+        Next
+        Data.WriteTo(Tiff)
+        Using fs As New FileStream(fPath, FileMode.Create)
+            If jpg(0) <> &HFF OrElse jpg(1) <> &HD8 Then
+                fs.Write(jpg, 0, jpg.Length)
+                Return
+            End If
+            ' SOI の直後に新しい APP1（"Exif\0\0" + TIFF）、元の APP1(Exif) を除くセグメント、SOS 以降
+            Dim Len As Integer = Tiff.Length + 8
+            fs.Write({&HFF, &HD8, &HFF, &HE1, CByte(Len >> 8), CByte(Len And &HFF), &H45, &H78, &H69, &H66, 0, 0}, 0, 12)
+            Tiff.WriteTo(fs)
+            Dim i As Integer = 2
+            Do While jpg(i + 1) <> &HDA
+                Dim SegLen As Integer = jpg(i + 2) * 256 + jpg(i + 3) + 2
+                If jpg(i + 1) <> &HE1 OrElse System.Text.Encoding.ASCII.GetString(jpg, i + 4, 4) <> "Exif" Then fs.Write(jpg, i, SegLen)
+                i += SegLen
+            Loop
+            fs.Write(jpg, i, jpg.Length - i)
+        End Using
+    End Sub
+
+    ' お天気の入力：入力セルの日付の空模様・気温・コメントを frmWeather で登録する
+    Private Sub WeatherBtn_Click(sender As Object, e As EventArgs) Handles WeatherBtn.Click
+        Dim Hizuke As Date = GridDateFunc(InputDGView)
+        Dim wthr As New Weather(weatherFile)
+        wthr.weatherDataRead(Hizuke)
+        Dim Kion As New KionInfo(KionFile)
+        Kion.KionDataRead(Hizuke)
+        Using fm As New frmWeather With {.CurDateLink = Hizuke, .WeatherIdxLink = wthr.WeatherMarkIdxPro,
+                                         .KionLLink = Kion.KionLStrLink, .KionHLink = Kion.KionHStrLink, .CommentLink = Kion.CommentLink}
+            fm.ShowDialog(frmMDIForm)
+            If fm.UpdateFlagLink Then frmMDIForm.ssLabel3.Text = Hizuke.ToString("yyyy/M/d") & "のお天気を登録しました"
+        End Using
     End Sub
 #End Region
 
