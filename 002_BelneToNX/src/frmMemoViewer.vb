@@ -47,9 +47,9 @@ Public Class frmMemoViewer
         RichTextBox1.BackColor = BaseLightColor                                                           '背景色設定
         RichTextBox1.LanguageOption = RichTextBoxLanguageOptions.AutoFont                                 '文字パターン設定
         RichTextBox1.ImeMode = ImeMode.Hiragana                                                           'ひらがなモード
-        ' RtfLink must be set before the form loads. The memo is copied as RTF so its formatting
-        ' carries over.
-        RichTextBox1.Rtf = RTBSave.Rtf                                                                    'テキストセット
+        ' RtfLink must be set before the form loads. The memo is copied as text: Mono's RichTextBox
+        ' writes Japanese wrongly as RTF.
+        RichTextBox1.Text = RTBSave.Text                                                                  'テキストセット
     End Sub
 
     Private Sub frmMemoViewer_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
