@@ -13,11 +13,6 @@ Public Class InputSideJobTests
 
     Private ReadOnly Photo As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PhotoExif.jpg")
 
-    ' A control's protected On… method, which raises the event as the user's action does.
-    Private Shared Sub Raise(target As Object, name As String, e As EventArgs)
-        target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
-    End Sub
-
     ' View 0 open, with the crop of key chosen in its tree.
     Private Shared Function InputView(key As String) As frmDataInput
         BelneTo.NX.My.MyProject.Forms.frmMDIForm.Show()

@@ -11,12 +11,6 @@ Public Class PhotoLayoutTests
 
     Private ReadOnly Photo As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PhotoExif.jpg")
 
-    Private ReadOnly Property Mdi As frmMDIForm
-        Get
-            Return BelneTo.NX.My.MyProject.Forms.frmMDIForm
-        End Get
-    End Property
-
     <Fact>
     Public Sub PhotoViewListsTheDaysPhotoOfTheCrop()
         Dim dir As String = IO.Path.Combine(MyGardenPath, "IMAGE", Today.ToString("yyyyMMdd"), "00002")

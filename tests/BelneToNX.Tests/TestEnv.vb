@@ -39,4 +39,16 @@ Friend Module TestEnv
         day.SetAttribute("date", Today.ToString("yyyy") & "/1/1")
         xmlHoDoc.DocumentElement.AppendChild(day)
     End Sub
+
+    ' The program's main window, its default instance as the program uses it.
+    Friend ReadOnly Property Mdi As frmMDIForm
+        Get
+            Return BelneTo.NX.My.MyProject.Forms.frmMDIForm
+        End Get
+    End Property
+
+    ' A control's protected On… method, which raises the event as the user's action does.
+    Friend Sub Raise(target As Object, name As String, e As EventArgs)
+        target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
+    End Sub
 End Module

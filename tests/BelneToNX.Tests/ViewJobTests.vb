@@ -10,17 +10,6 @@ Public Class ViewJobTests
         TestEnv.Init()
     End Sub
 
-    Private ReadOnly Property Mdi As frmMDIForm
-        Get
-            Return BelneTo.NX.My.MyProject.Forms.frmMDIForm
-        End Get
-    End Property
-
-    ' A control's protected On… method, which raises the event as the user's action does.
-    Private Shared Sub Raise(target As Object, name As String, e As EventArgs)
-        target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
-    End Sub
-
     ' The values of column col (all columns when -1) of a grid.
     Private Shared Function Values(g As DataGridView, Optional col As Integer = -1) As Object()
         Return g.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell).Where(Function(c) col < 0 OrElse c.ColumnIndex = col)).Select(Function(c) c.Value).ToArray()

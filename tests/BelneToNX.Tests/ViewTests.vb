@@ -8,12 +8,6 @@ Public Class ViewTests
         TestEnv.Init()
     End Sub
 
-    Private ReadOnly Property Mdi As frmMDIForm
-        Get
-            Return BelneTo.NX.My.MyProject.Forms.frmMDIForm
-        End Get
-    End Property
-
     <Fact>
     Public Sub ViewOpenSubOpensTheTableAndSummaryViews()
         SaveRegInfo("Startup", "CurrentView", "2")
@@ -36,7 +30,7 @@ Public Class ViewTests
         Mdi.ViewOpenSub(1)
         Dim grid As DataGridView = BelneTo.NX.My.MyProject.Forms.frmScheduleView.DataGridView1
         ' The toolbar's click, as a user's click raises it.
-        GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Mdi.ToolStrip1, {New ToolStripItemClickedEventArgs(Mdi.tsExcel)})
+        Raise(Mdi.ToolStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(Mdi.tsExcel))
         Dim text As String = IO.File.ReadAllText(file)
         Assert.Contains(grid.Columns(0).HeaderCell.Value.ToString, text)
         Assert.StartsWith("【　テーブルビュー　】", text.TrimStart(ChrW(&HFEFF)))
