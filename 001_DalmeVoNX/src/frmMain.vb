@@ -203,7 +203,7 @@ Public Class frmMain
             yyLabel(i).BorderStyle = BorderStyle.FixedSingle
             yyLabel(i).TextAlign = ContentAlignment.MiddleCenter
             Dim fam As New FontFamily("Times New Roman")
-            yyLabel(i).Font = New Font(fam, 10, FontStyle.Bold Or FontStyle.Italic)
+            yyLabel(i).Font = New Font(fam, 9, FontStyle.Bold Or FontStyle.Italic)
             yyLabel(i).Visible = True
         Next
 
@@ -256,7 +256,7 @@ Public Class frmMain
             DataGridView1(lp1).PerformLayout()
 
             '行の基本フォント
-            DataGridView1(lp1).RowsDefaultCellStyle.Font = New Font("Arial", 9)
+            DataGridView1(lp1).RowsDefaultCellStyle.Font = New Font("Arial", 8)
 
             '各行の縦幅を設定
             Dim row As Int32

@@ -508,9 +508,9 @@ Public Class frmPhotoEnlargeView
 
         Panel1.Visible = False
 
-        ' Clone gives PictureBox6 its own copy, so the displayed image is never the entry held in
-        ' srcImage.
-        tmpImgData = orgImage.Clone                                         'クローンで書換防止
+        ' A new Bitmap gives PictureBox6 its own copy, so the displayed image is never the entry
+        ' held in srcImage. Unlike a Clone of a JPEG, Mono also draws it at its own size.
+        tmpImgData = New Bitmap(orgImage)                                   'コピーで書換防止
         PictureBox6.Image = Nothing                                         'セットする前にメモリ解放
 
         ' The display size is the original size times pZoom/100. For example, 4000×3000 at 15%

@@ -1119,7 +1119,7 @@ Public Class frmScheduleView
             DGView.Columns(i).DefaultCellStyle.SelectionForeColor = Color.Black 'v1.13　選択時文字 白→黒  ,白文字で黒背景にした時、白黒反転表示していた
             DGView.Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopLeft
             DGView.Columns(i).DefaultCellStyle.WrapMode = DataGridViewTriState.True
-            DGView.Columns(i).DefaultCellStyle.Padding = New Padding(2, 2, 0, 2)
+            DGView.Columns(i).DefaultCellStyle.Padding = New Padding(2, 0, 0, 0)
             DGView.Columns(i).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             DGView.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
         Next

@@ -754,7 +754,7 @@ Public Class frmSummaryView
             DataGridView1.Columns(iz3).DefaultCellStyle.BackColor = Color.White
             DataGridView1.Columns(iz3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopLeft
             DataGridView1.Columns(iz3).DefaultCellStyle.WrapMode = DataGridViewTriState.False
-            DataGridView1.Columns(iz3).DefaultCellStyle.Padding = New Padding(2, 1, 0, 1)
+            DataGridView1.Columns(iz3).DefaultCellStyle.Padding = New Padding(2, 0, 0, 0)
             DataGridView1.Columns(iz3).SortMode = DataGridViewColumnSortMode.NotSortable
         Next
 
