@@ -42,7 +42,7 @@ Module MdClipboard
         Try
             Dim data As IDataObject = GetDataObject()
             Dim DrpFileName() As String
-            If data.GetDataPresent(DataFormats.FileDrop) Then
+            If data IsNot Nothing AndAlso data.GetDataPresent(DataFormats.FileDrop) Then
                 DrpFileName = CType(data.GetData(DataFormats.FileDrop), String())
                 '第１ファイルのみ引数とする
                 Return DrpFileName(0)

@@ -153,7 +153,7 @@ Foot:
 
         ' Only the top folder is searched, the extension match ignores case, and files after the
         ' 99th are skipped.
-        For Each sFile As String In IO.Directory.GetFiles(picFolderPath)
+        For Each sFile As String In IO.Directory.GetFiles(picFolderPath).OrderBy(Function(f) f)
             Select Case LCase(Path.GetExtension(sFile))
                 Case ".jpg", ".bmp", ".gif", ".png"
                     If picPaths Is Nothing Then

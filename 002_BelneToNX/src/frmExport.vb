@@ -147,6 +147,7 @@ Friend Class frmExport
 
             '*** フォルダ情報から年月を取得・以降年月単位に処理を行う
             Dim arrayX1() As String = Directory.GetDirectories(MyGardenPath)
+            Array.Sort(arrayX1)
 
             For Each ichi As String In arrayX1
                 Dim cYYYYMM As String = Path.GetFileName(ichi)
@@ -155,6 +156,7 @@ Friend Class frmExport
                 If IsNumeric(cYYYYMM) And Len(cYYYYMM) = 6 Then
 
                     Dim arrayX2() As String = Directory.GetFiles(ichi)
+                    Array.Sort(arrayX2)
 
                     For Each file As String In arrayX2
                         Dim cMMDD As String = Path.GetFileNameWithoutExtension(file)

@@ -69,6 +69,7 @@ Public Class frmHolidayMain
         ' ヘッダセルは -1 なので対象外
         If e.ColumnIndex >= 0 And e.RowIndex >= 0 Then
             Call DayClickSub(e.ColumnIndex, e.RowIndex)
+            Call DataGridView1_CellMouseEnter(sender, e)        ' 上の日付表示も書き直す
         End If
 
         DataGridView1.ClearSelection()

@@ -713,6 +713,7 @@ Public Class frmListView
                 CurDate = csSelDate
                 frmMDIForm.ViewOpenSub(0)
             Case "csHukusya"
+                ContextMenuStrip1.Close()
                 If MsgBox("複写していいですか？", vbYesNo + vbQuestion + MsgBoxStyle.MsgBoxSetForeground, MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                     ' htSave is the cell under the right-click. The menu item is clicked later,
                     ' when the mouse may be elsewhere.

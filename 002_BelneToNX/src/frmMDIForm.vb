@@ -777,6 +777,8 @@ Friend Class frmMDIForm
         myForm.LocationYLink = pnt.Y + 60
         myForm.ShowDialog()
         myForm.Dispose()
+        ' The view is opened again once the dialog is gone, so it shows what 適用 changed.
+        ViewOpenSub(CurrentView)
 
     End Sub
 #End Region

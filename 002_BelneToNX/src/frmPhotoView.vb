@@ -159,6 +159,7 @@ Public Class frmPhotoView
             If System.IO.Directory.Exists(ImageFolder) = True Then
 
                 Dim Root1() As String = System.IO.Directory.GetDirectories(ImageFolder)
+                Array.Sort(Root1)
                 For Each pass2 As String In Root1
 
                     ' Folder names are compared as strings against yyyyMMdd. Fixed-width digit
@@ -173,6 +174,7 @@ Public Class frmPhotoView
                             ' file in that folder is treated as one photo.
                             If Path.GetFileName(SakuRoot) = CurNodeKey Then
                                 Dim Root3() As String = System.IO.Directory.GetFiles(SakuRoot)
+                                Array.Sort(Root3)
                                 For Each pass3 As String In Root3
                                     ' kk is the index of the last photo placed, so it stays -1
                                     ' when nothing was found and the count is kk + 1.

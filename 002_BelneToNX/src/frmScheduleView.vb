@@ -748,7 +748,7 @@ Public Class frmScheduleView
         Dim FstNendo As String = topDate.ToString("yyyyMM")
         Dim LstNendo As String = topDate.AddDays(CInt(ComboBox1.Text) - 1).ToString("yyyyMM")
         Dim YearBefore_YyyyMm As String = topDate.AddMonths(-6).ToString("yyyyMM")
-        For Each Item As String In Directory.GetDirectories(MyGardenPath) '日付型で作成された年度初めの年月２００件のデータ行を回す
+        For Each Item As String In Directory.GetDirectories(MyGardenPath).OrderBy(Function(d) d) '日付型で作成された年度初めの年月２００件のデータ行を回す
             Dim DirName As String = Path.GetFileName(Item)
 
             If IsNumeric(DirName) AndAlso DirName.Length = 6 Then
@@ -756,7 +756,7 @@ Public Class frmScheduleView
                 ' dates. This branch scans from six months before topDate up to the month of
                 ' topDate.
                 If (DirName >= YearBefore_YyyyMm) And (DirName <= FstNendo) Then ' yyyyMMより半年前のYyyyMM～FstNendo
-                    For Each Item4 As String In Directory.GetFiles(Item, "*.dat") ' Item=xxxx\MyGarden\YyyyMM
+                    For Each Item4 As String In Directory.GetFiles(Item, "*.dat").OrderBy(Function(f) f) ' Item=xxxx\MyGarden\YyyyMM
                         Dim wDateStr As String = Path.GetFileNameWithoutExtension(Item4)
                         ' Only days strictly before topDate go into the past bins; topDate itself
                         ' is handled by the shown-range branch.
@@ -874,7 +874,7 @@ Public Class frmScheduleView
                 If DirName >= LstNendo Then 'v1.18 Dropbox中断時の対応
                     ' 日誌データ表示期間の最終月 
                     ' 日誌データのファイル抽出処理 
-                    For Each Item4 As String In Directory.GetFiles(Item, "*.dat") ' Item=xxxx\MyGarden\YyyyMM
+                    For Each Item4 As String In Directory.GetFiles(Item, "*.dat").OrderBy(Function(f) f) ' Item=xxxx\MyGarden\YyyyMM
                         Dim wDateStr2 As String = Path.GetFileNameWithoutExtension(Item4)
                         If wDateStr2 > topDate.AddDays(CInt(ComboBox1.Text) - 1).ToString("yyyyMMdd") Then
 

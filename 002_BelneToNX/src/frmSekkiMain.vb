@@ -283,7 +283,7 @@ Public Class frmSekkiMain
         If ht.ColumnIndex >= 0 And ht.RowIndex >= 0 Then
 
             '空白セルは無視する
-            If DataGridView1.CurrentCell.Value Is Nothing Then Exit Sub
+            If CStr(DataGridView1.CurrentCell.Value) = "" Then Exit Sub
 
             Dim Row As Integer = DataGridView1.CurrentCell.RowIndex
             Dim Col As Integer = DataGridView1.CurrentCell.ColumnIndex
@@ -521,8 +521,6 @@ Public Class frmSekkiMain
                 End If
             End If
         Next
-
-        updateFlag = False
 
     End Sub
 

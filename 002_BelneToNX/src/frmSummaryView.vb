@@ -564,6 +564,7 @@ Public Class frmSummaryView
         Dim yyyyMMstr As String = topDate.ToString("yyyyMM")
 
         Dim folders() As String = IO.Directory.GetDirectories(MyGardenPath)
+        Array.Sort(folders)
         For Each folder As String In folders
             Dim foldername As String = IO.Path.GetFileName(folder)
 
@@ -573,6 +574,7 @@ Public Class frmSummaryView
             If IsNumeric(foldername) AndAlso foldername.Length = 6 AndAlso foldername >= yyyyMMstr Then
 
                 Dim files() As String = IO.Directory.GetFiles(folder, "*.dat", IO.SearchOption.TopDirectoryOnly)
+                Array.Sort(files)
 
                 For Each filename As String In files
                     Dim filedd As String = Path.GetFileNameWithoutExtension(filename)

@@ -33,9 +33,11 @@ Public Class DialogJobTests
     End Sub
 
     <Fact>
-    Public Sub ExportWritesEachDiaryDayWithItsCropName()
-        Dim day As New Date(2025, 6, 14)
-        DiaryAddSub("00002", day, "支柱立て", 0)
+    Public Sub ExportWritesEachDiaryDayWithItsCropNameInDateOrder()
+        ' Made out of date order, so neither the order of making nor its reverse is date order.
+        For Each d As Date In {New Date(2025, 6, 14), New Date(2025, 6, 3), New Date(2025, 6, 20), New Date(2025, 5, 9)}
+            DiaryAddSub("00002", d, "支柱立て" & d.ToString("MMdd"), 0)
+        Next
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "export_" & Guid.NewGuid().ToString("N") & ".txt")
         Using f As New frmExport
             f.Show()
@@ -43,16 +45,21 @@ Public Class DialogJobTests
             GetType(frmExport).GetField("filePath", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, file)
             Assert.True(CBool(GetType(frmExport).GetMethod("ExportEngine", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing)))
         End Using
-        Assert.Contains(SakuNameGetFunc("00002") & vbTab & "00002" & vbTab & "支柱立て", IO.File.ReadAllText(file, Encoding.GetEncoding("shift_jis")))
+        Dim text As String = IO.File.ReadAllText(file, Encoding.GetEncoding("shift_jis"))
+        Assert.Contains(SakuNameGetFunc("00002") & vbTab & "00002" & vbTab & "支柱立て0614", text)
+        Dim at() As Integer = {"0509", "0603", "0614", "0620"}.Select(Function(md) text.IndexOf("支柱立て" & md)).ToArray()
+        Assert.DoesNotContain(-1, at)
+        Assert.Equal(at.OrderBy(Function(i) i), at)
     End Sub
 
     <Fact>
-    Public Sub SolarTermsSetForTheYearAreShownWhenTheDialogOpensAgain()
+    Public Sub SolarTermsSetForTheYearAreKeptAfterAYearSwitchAndShownWhenTheDialogOpensAgain()
         Dim first As String
         Using f As New frmSekkiMain
             f.Show()
             f.setBtn.PerformClick()
             first = f.SelBtn1_00.Text
+            f.ComboBox1.SelectedIndex += 1
             f.Close()
         End Using
         Assert.Matches("^01/0[4-7]$", first)
