@@ -21,22 +21,32 @@ Namespace TALNOREL_ClassLibrary
             Dim tag = Function(id As Integer) As PropertyItem
                           Return If(Array.IndexOf(ids, id) >= 0, img.GetPropertyItem(id), Nothing)
                       End Function
+            ' 値は libgdiplus ではファイルのバイト順（"MM" / "II"）のまま、Windows の GDI+ ではマシンの順で渡される。
+            ' どちらかは小さな SHORT 値の ResolutionUnit か Orientation で分かる
+            Dim big As Boolean = {&H128, &H112}.Any(Function(id) Array.IndexOf(ids, id) >= 0 AndAlso img.GetPropertyItem(id).Value(0) = 0)
+            Dim bytes = Function(b As Byte(), o As Integer, n As Integer) As Byte()
+                            Dim x As Byte() = b.Skip(o).Take(n).ToArray
+                            If big = BitConverter.IsLittleEndian Then Array.Reverse(x)
+                            Return x
+                        End Function
+            Dim u32 = Function(b As Byte(), o As Integer) BitConverter.ToUInt32(bytes(b, o, 4), 0)
+            Dim i32 = Function(b As Byte(), o As Integer) BitConverter.ToInt32(bytes(b, o, 4), 0)
             Dim p As PropertyItem
             p = tag(36867) : If p IsNot Nothing Then _DateTimeOriginal = AsciiOf(p)
             p = tag(272) : If p IsNot Nothing Then _CameraType = AsciiOf(p)
             p = tag(33434)
             If p IsNot Nothing Then
-                Dim n As Double = BitConverter.ToUInt32(p.Value, 0), dn As Double = BitConverter.ToUInt32(p.Value, 4)
+                Dim n As Double = u32(p.Value, 0), dn As Double = u32(p.Value, 4)
                 If n > 0 AndAlso dn > 0 Then _Exposure = IIf(n < dn, "1/" & Math.Round(dn / n), (n / dn).ToString("0.#"))
             End If
             p = tag(33437)
-            If p IsNot Nothing AndAlso BitConverter.ToUInt32(p.Value, 4) > 0 Then
-                _FNumber = "F" & (BitConverter.ToUInt32(p.Value, 0) / BitConverter.ToUInt32(p.Value, 4)).ToString("0.0")
+            If p IsNot Nothing AndAlso u32(p.Value, 4) > 0 Then
+                _FNumber = "F" & (u32(p.Value, 0) / u32(p.Value, 4)).ToString("0.0")
             End If
-            p = tag(34855) : If p IsNot Nothing Then _ISOSpeedRate = BitConverter.ToUInt16(p.Value, 0).ToString
+            p = tag(34855) : If p IsNot Nothing Then _ISOSpeedRate = BitConverter.ToUInt16(bytes(p.Value, 0, 2), 0).ToString
             p = tag(37380)
-            If p IsNot Nothing AndAlso BitConverter.ToInt32(p.Value, 4) <> 0 Then
-                Dim v As Double = BitConverter.ToInt32(p.Value, 0) / BitConverter.ToInt32(p.Value, 4)
+            If p IsNot Nothing AndAlso i32(p.Value, 4) <> 0 Then
+                Dim v As Double = i32(p.Value, 0) / i32(p.Value, 4)
                 _ExposureBias = IIf(v = 0, "0", v.ToString("+0.0;-0.0") & "EV")
             End If
             p = tag(37510) : If p IsNot Nothing Then _UserComment = CommentOf(p.Value)

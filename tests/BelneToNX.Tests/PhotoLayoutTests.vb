@@ -28,17 +28,20 @@ Public Class PhotoLayoutTests
     End Sub
 
     <Fact>
-    Public Sub PhotoPopupShowsTheExifLines()
-        Dim img As Image = Nothing
-        Call New TALNOREL_ClassLibrary.PictureReadAndDisp2().NormalPicGetSub(Photo, img)
-        Using f As New frmPhotoPopup
-            f.ImageLink = img
-            f.fNameLink = "P001.jpg"
-            f.Show()
-            Assert.Equal("撮影日時：2024/05/03 10:20　カメラ：TestCam X100" & vbNewLine &
-                         "露出時間：1/125　F値：F2.8　ISO感度：200　露出補正：無し", f.Label3.Text)
-            Assert.Equal("なすの花が咲いた", f.Label2.Text)
-        End Using
+    Public Sub PhotoPopupShowsTheExifLinesOfLittleAndBigEndianPhotos()
+        ' PhotoExifMM.jpg holds the same EXIF values as PhotoExif.jpg in big-endian ("MM") order.
+        For Each file As String In {Photo, Photo.Replace("PhotoExif.jpg", "PhotoExifMM.jpg")}
+            Dim img As Image = Nothing
+            Call New TALNOREL_ClassLibrary.PictureReadAndDisp2().NormalPicGetSub(file, img)
+            Using f As New frmPhotoPopup
+                f.ImageLink = img
+                f.fNameLink = "P001.jpg"
+                f.Show()
+                Assert.Equal("撮影日時：2024/05/03 10:20　カメラ：TestCam X100" & vbNewLine &
+                             "露出時間：1/125　F値：F2.8　ISO感度：200　露出補正：無し", f.Label3.Text)
+                Assert.Equal("なすの花が咲いた", f.Label2.Text)
+            End Using
+        Next
     End Sub
 
     <Fact>
