@@ -478,7 +478,11 @@ Friend Class frmMDIForm
             ' ウィンドウサイズの保存...
             WindowSizeSaveSub()
             ' 子ウィンドウを消す
-            Me.ActiveMdiChild.Close()
+            ' Disposed as well: Mono leaves a child closed under an open dialog (settings) undisposed,
+            ' and Show would bring the old form back.
+            Dim child As Form = Me.ActiveMdiChild
+            child.Close()
+            child.Dispose()
         End If
 
         ' 現在のビュー情報を更新
@@ -777,8 +781,6 @@ Friend Class frmMDIForm
         myForm.LocationYLink = pnt.Y + 60
         myForm.ShowDialog()
         myForm.Dispose()
-        ' The view is opened again once the dialog is gone, so it shows what 適用 changed.
-        ViewOpenSub(CurrentView)
 
     End Sub
 #End Region
