@@ -23,7 +23,7 @@ Namespace TALNOREL_ClassLibrary
                       End Function
             ' 値は libgdiplus ではファイルのバイト順（"MM" / "II"）のまま、Windows の GDI+ ではマシンの順で渡される。
             ' どちらかは小さな SHORT 値の ResolutionUnit か Orientation で分かる
-            Dim big As Boolean = {&H128, &H112}.Any(Function(id) Array.IndexOf(ids, id) >= 0 AndAlso img.GetPropertyItem(id).Value(0) = 0)
+            Dim big As Boolean = {tag(&H128), tag(&H112)}.Any(Function(q) q IsNot Nothing AndAlso q.Value(0) = 0)
             Dim bytes = Function(b As Byte(), o As Integer, n As Integer) As Byte()
                             Dim x As Byte() = b.Skip(o).Take(n).ToArray
                             If big = BitConverter.IsLittleEndian Then Array.Reverse(x)
