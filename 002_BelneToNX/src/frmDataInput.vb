@@ -219,7 +219,7 @@ Public Class frmDataInput
                 Dim x As Integer = CInt((i Mod 7) * cw), y As Integer = th + yh + CInt((i \ 7) * ch)
                 If i < 7 Then YobiLabel(g, i).SetBounds(x, th, CInt((i + 1) * cw) - x, yh)
                 dgvs(i).ColumnHeadersHeight = CInt(20 * perDPIY)
-                dgvs(i).RowTemplate.Height = CInt(19 * perDPIY)
+                dgvs(i).RowTemplate.Height = CInt(21 * perDPIY)
                 dgvs(i).SetBounds(x, y, Math.Max(CInt((i Mod 7 + 1) * cw) - x - 1, 0), Math.Max(th + yh + CInt((i \ 7 + 1) * ch) - y - 1, 0))
             Next
             pnl.ResumeLayout()

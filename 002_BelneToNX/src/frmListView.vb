@@ -389,7 +389,7 @@ Public Class frmListView
             DGView.Columns(i).DefaultCellStyle.BackColor = Color.White
             DGView.Columns(i).DefaultCellStyle.SelectionForeColor = Color.Black
             DGView.Columns(i).DefaultCellStyle.WrapMode = DataGridViewTriState.[False]
-            DGView.Columns(i).DefaultCellStyle.Padding = If(i Mod 2 = 1, Padding.Empty, New Padding(2, 1, 0, 1))
+            DGView.Columns(i).DefaultCellStyle.Padding = If(i Mod 2 = 1, Padding.Empty, New Padding(2, 0, 0, 0))
             DGView.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
         Next
 
