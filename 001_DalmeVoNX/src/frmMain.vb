@@ -102,6 +102,12 @@ Public Class frmMain
         Catch ex As Xml.XmlException
             MsgBox("XMLファイルの更新の際エラーが発生しました。" & vbCrLf & vbCrLf & ex.ToString, MsgBoxStyle.Critical)
             Exit Sub
+        Catch ex As IO.IOException
+            MsgBox("XMLファイルの更新の際エラーが発生しました。" & vbCrLf & vbCrLf & ex.ToString, MsgBoxStyle.Critical)
+            Exit Sub
+        Catch ex As UnauthorizedAccessException
+            MsgBox("XMLファイルの更新の際エラーが発生しました。" & vbCrLf & vbCrLf & ex.ToString, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
 
     End Sub
