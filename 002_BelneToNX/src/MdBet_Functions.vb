@@ -33,9 +33,10 @@ Module MdRegInfo
         End If
 
         Try
-            Dim reader As New StreamReader(RegInfoXmlFile, System.Text.Encoding.GetEncoding("SHIFT_JIS"))
-            xmlRegDoc.Load(reader)
-            reader.Close()
+            Using reader As New StreamReader(RegInfoXmlFile, System.Text.Encoding.GetEncoding("SHIFT_JIS"))
+                xmlRegDoc.Load(reader)
+                reader.Close()
+            End Using
             ' If loading fails, xmlRegRoot is not assigned, and SaveRegInfo needs it to append new
             ' entries.
             xmlRegRoot = xmlRegDoc.DocumentElement
@@ -205,13 +206,9 @@ Module MdUndoRedo
         If Not Directory.Exists(MyGardenPath) Then Exit Sub
         PreResDataSaveSub(tarIdx, "res", Hizuke1, Hizuke2)
         frmDataInput.UndoBtn.Enabled = True
-        ' UndoMaxCtr only grows here. It is the highest folder that redo may reach.
-        If UndoCtr >= UndoMaxCtr Then
-            UndoMaxCtr = UndoCtr
-            frmDataInput.RedoBtn.Enabled = False
-        Else
-            frmDataInput.RedoBtn.Enabled = True
-        End If
+        ' A new edit becomes the end of the history. UndoMaxCtr is the highest folder that redo may reach.
+        UndoMaxCtr = UndoCtr
+        frmDataInput.RedoBtn.Enabled = False
     End Sub
     Private Sub PreResDataSaveSub(ByVal tarIdx As Integer, _
                                   ByVal PreRes As String, _
