@@ -60,6 +60,9 @@ Module Md菜園写真
         ' previous selection.
         picKensu = 0
         Array.Clear(picFileName, 0, picFileName.Length)
+        For n1 As Integer = 0 To picImage.GetUpperBound(0)
+            If picImage(n1) IsNot Nothing Then picImage(n1).Dispose()
+        Next
         Array.Clear(picImage, 0, picImage.Length)
 
         '表示されている写真をすべて消去
@@ -295,6 +298,7 @@ Foot:
                 ImgAtt.Dispose()
             End Using
             myBitmap.Dispose()
+            myBitmap2.Dispose()
 
         Catch ex As Exception
 
