@@ -106,7 +106,7 @@ Module Mdクラスカラー
         If colorData.IsKnownColor = True Then
             ColorNameSetFunction = "  " & colorData.ToKnownColor.ToString
         Else
-            ColorNameSetFunction = "  " & "#" & colorData.R.ToString("X") & colorData.G.ToString("X") & colorData.B.ToString("X")
+            ColorNameSetFunction = "  " & "#" & colorData.R.ToString("X2") & colorData.G.ToString("X2") & colorData.B.ToString("X2")
         End If
     End Function
 
@@ -162,9 +162,9 @@ Module Mdクラスカラー
     Public Function JpegCreateFunction(ByVal width As Integer, ByVal height As Integer, ByVal tColor As System.Drawing.Color) As System.Drawing.Bitmap
         '指定された色のbitmapを作る
         Dim bmp As New System.Drawing.Bitmap(width, height)
-        With System.Drawing.Graphics.FromImage(bmp)
-            .FillRectangle(New SolidBrush(tColor), New Rectangle(0, 0, width, height))
-        End With
+        Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bmp), br As New SolidBrush(tColor)
+            g.FillRectangle(br, New Rectangle(0, 0, width, height))
+        End Using
         JpegCreateFunction = bmp
     End Function
 End Module
