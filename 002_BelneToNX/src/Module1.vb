@@ -267,7 +267,9 @@ Module Module1
             If File.Exists(pPath) Then
                 ' Any failure to read the associated icon falls through to the Catch and returns
                 ' Nothing.
-                GetIconFunc = Icon.ExtractAssociatedIcon(pPath).ToBitmap()
+                Using ic As Icon = Icon.ExtractAssociatedIcon(pPath)
+                    GetIconFunc = ic.ToBitmap()
+                End Using
             ElseIf Directory.Exists(pPath) Then
                 GetIconFunc = My.Resources.Folder
             Else
@@ -319,8 +321,8 @@ Module Module1
     End Sub
     Public Sub BottomLineDrawSub(e As DataGridViewCellPaintingEventArgs, pn As Pen)
         e.Graphics.DrawLine(pn, _
-                            e.CellBounds.X, e.CellBounds.Bottom, _
-                            e.CellBounds.Right - 1, e.CellBounds.Bottom)
+                            e.CellBounds.X, e.CellBounds.Bottom - 1, _
+                            e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
     End Sub
     Public Sub LeftLineDrawSub(e As DataGridViewCellPaintingEventArgs, pn As Pen)
         e.Graphics.DrawLine(pn, _
@@ -450,7 +452,7 @@ Module Module1
         ' example, at a DPI scale of 1.5 that height is 45.
         If spContainer3.Height = CInt(30 * perDPIY) Then
             spContainer3.Height = SplitterHeightSave3
-            spContainer3.Top = frm.Height - spContainer3.Height
+            spContainer3.Top = frm.ClientSize.Height - spContainer3.Height
             vButton.Image = My.Resources.down
             ' The upper container fills the space above the repositioned lower one.
             spContainer2.Height = spContainer3.Top - spContainer2.Top
