@@ -389,9 +389,10 @@ Namespace My
 
             If IO.File.Exists(kinenbiXmlFile) Then
                 Try
-                    Dim reader As New IO.StreamReader(kinenbiXmlFile, System.Text.Encoding.GetEncoding("SHIFT_JIS"))
-                    xmlKiDoc.Load(reader)
-                    reader.Close()
+                    Using reader As New IO.StreamReader(kinenbiXmlFile, System.Text.Encoding.GetEncoding("SHIFT_JIS"))
+                        xmlKiDoc.Load(reader)
+                        reader.Close()
+                    End Using
                 Catch ex As Exception
                     MsgBox("記念日XMLファィルが壊れているようです。" & vbCrLf & vbCrLf & ex.ToString,
                                MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxSetForeground,
@@ -422,9 +423,10 @@ Namespace My
             End If
 
             Try
-                Dim reader As New IO.StreamReader(holidayXmlFile, System.Text.Encoding.GetEncoding("SHIFT_JIS"))
-                xmlHoDoc.Load(reader)
-                reader.Close()
+                Using reader As New IO.StreamReader(holidayXmlFile, System.Text.Encoding.GetEncoding("SHIFT_JIS"))
+                    xmlHoDoc.Load(reader)
+                    reader.Close()
+                End Using
                 ' The root is only assigned after a successful load. On failure it keeps its
                 ' earlier value.
                 xmlHoRoot = xmlHoDoc.DocumentElement
@@ -616,9 +618,10 @@ Namespace My
             End If
 
             Try
-                Dim reader As New IO.StreamReader(SekkiXmlFile, System.Text.Encoding.GetEncoding("SHIFT_JIS"))
-                xmlSekDoc.Load(reader)
-                reader.Close()
+                Using reader As New IO.StreamReader(SekkiXmlFile, System.Text.Encoding.GetEncoding("SHIFT_JIS"))
+                    xmlSekDoc.Load(reader)
+                    reader.Close()
+                End Using
                 xmlSekRoot = xmlSekDoc.DocumentElement
             Catch ex As Exception
                 MsgBox("二十四節季XMLファィルが壊れているようです。" & vbCrLf & vbCrLf & ex.ToString,
