@@ -122,6 +122,7 @@ Public Class frmBackup
             End If
         End If
 
+        GoBtn.Enabled = False
         Cursor.Current = Cursors.WaitCursor
         Dim rtn8 As Integer = CInt(doBackup())
         Cursor.Current = Cursors.Default
@@ -136,6 +137,7 @@ Public Class frmBackup
         Else
             ssLabel1.Text = ""
             ssLabel2.Text = ""
+            GoBtn.Enabled = True
 
         End If
 
@@ -177,7 +179,7 @@ Public Class frmBackup
 
                         If wkSub = 10 Then
                             jFlg = True
-                            MsgBox("世代数をオーバーした過去のバックアップフォルダを削除できませんでした。" & vbCrLf & "マニュアルで削除して下さい。" & vbCrLf & vbCrLf & dirPathTbl(i) & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxSetForeground, "徒然MyGarden.NX")
+                            MsgBox("世代数をオーバーした過去のバックアップフォルダを削除できませんでした。" & vbCrLf & "マニュアルで削除して下さい。" & vbCrLf & vbCrLf & dirPathTbl(i) & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.MsgBoxSetForeground, "徒然MyGarden.NX")
                         End If
 
                     End Try
@@ -212,12 +214,15 @@ Public Class frmBackup
             ' KB. There is no safety margin, so equal sizes pass.
             i = CInt(Int(GetDirectorySize(New System.IO.DirectoryInfo(MyGardenPath)) / 1024.0))
 
-            Dim dr As DriveInfo
-            dr = New DriveInfo(TarFolder)
+            Dim dr As DriveInfo = Nothing
+            Try
+                dr = New DriveInfo(TarFolder)
+            Catch ex As ArgumentException
+            End Try
 
             ' AvailableFreeSpace is the space available to the current user on the drive of
-            ' TarFolder.
-            If Int(dr.AvailableFreeSpace / 1024.0) < i Then
+            ' TarFolder. When TarFolder has no drive letter (a network share), the check is skipped.
+            If dr IsNot Nothing AndAlso Int(dr.AvailableFreeSpace / 1024.0) < i Then
                 MsgBox("バックアップ先に十分な空き容量がありません。バックアップ処理を中断します", MsgBoxStyle.Critical Or MsgBoxStyle.MsgBoxSetForeground, "徒然MyGarden.NX")
                 BackupReady = False
 
