@@ -111,7 +111,7 @@ Public Class frmComment
     Private Sub ContextMenuStrip1_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
         cmCopy.Enabled = IIf(RichTextBox1.SelectionLength = 0, False, True)
         cmCut.Enabled = IIf(RichTextBox1.SelectionLength = 0, False, True)
-        cmAll_Select.Enabled = IIf(RichTextBox1.SelectionLength = 0, False, True)
+        cmAll_Select.Enabled = IIf(RichTextBox1.TextLength = 0, False, True)
         cmDelete.Enabled = IIf(RichTextBox1.SelectionLength = 0, False, True)
         Dim ido As IDataObject = Clipboard.GetDataObject()
         cmPaste.Enabled = IIf(ido.GetDataPresent(DataFormats.Text), True, False)
