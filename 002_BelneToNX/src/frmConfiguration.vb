@@ -122,7 +122,9 @@ Friend Class frmConfiguration
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         If LoadSw Then
             If tekiBtn.Enabled Then
+                LoadSw = False
                 TabControl1.SelectedIndex = currentTab
+                LoadSw = True
                 MsgBox("更新されている項目があります。先に適用ボタンをクリックして下さい", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxSetForeground, "徒然MyGarden.NX")
                 Exit Sub
             Else
@@ -146,6 +148,7 @@ Friend Class frmConfiguration
     End Sub
 
     Private Sub tekiBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tekiBtn.Click
+        tekiBtn.Enabled = False
         Select Case TabControl1.SelectedIndex
             Case 0
                 BaseTekiyoSub()
@@ -160,7 +163,6 @@ Friend Class frmConfiguration
             Case 5
                 LayoutTekiyoSub()
         End Select
-        tekiBtn.Enabled = False
     End Sub
 
     '　基本設定
@@ -282,7 +284,7 @@ Friend Class frmConfiguration
                             TextBox1.Enabled = True
                             rootBtn.Enabled = True
                             TabControl1.Enabled = True
-                            tekiBtn.Enabled = True
+                            tekiBtn.Enabled = AbortFlag
                         End If
                     Case vbNo
                         MsgBox("指定したフォルダを新しいフォルダとして利用します｡データは移行しませんでした｡", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxSetForeground, "徒然MyGarden.NX")
@@ -341,6 +343,8 @@ Friend Class frmConfiguration
 
             My.Application.KinenbiFileInitializeSub()
             frmMDIForm.ViewOpenSub(CurrentView)
+        Else
+            tekiBtn.Enabled = True
         End If
     End Sub
 
@@ -379,6 +383,7 @@ Friend Class frmConfiguration
                 TextBox4.BackColor = Color.Pink
                 TextBox5.BackColor = Color.Pink
                 MsgBox("パスワードに誤りがあります", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "徒然MyGarden.NX")
+                tekiBtn.Enabled = True
                 Exit Sub
             End If
             TextBox4.BackColor = White
