@@ -226,7 +226,7 @@ Friend Class frmExport
                                 For k As Integer = 0 To dataBox.GetUpperBound(0)
 
                                     Dim words() As String = dataBox(k).Split(vbTab)
-                                    Dim cWeekday As String = WeekdayName(Weekday(dtDate), True, Microsoft.VisualBasic.FirstDayOfWeek.System)
+                                    Dim cWeekday As String = WeekdayName(Weekday(dtDate), True, Microsoft.VisualBasic.FirstDayOfWeek.Sunday)
 
                                     ' The output line is the date with the weekday, the category
                                     ' name, then the group, which starts again with its work
