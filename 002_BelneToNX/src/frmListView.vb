@@ -144,83 +144,95 @@ Public Class frmListView
         Dim pen0 As New Pen(Color.White)
         Dim pen1 As New Pen(BaseMiddleColor2)
         Dim pen2 As New Pen(Color.Red, 1)
+        Try
 
-        If e.RowIndex = -1 Then
-            vGradientBrushSub(e, BaseMiddleColor, BaseLightColor)
-
-            PaintPartSub(e, Not (DataGridViewPaintParts.Background Or DataGridViewPaintParts.Border))
-            e.Handled = True
-
-        Else
-            If e.ColumnIndex = 0 Then
-                hGradientBrushSub(e, BaseMiddleColor, BaseLightColor)
-
-                ' Column 0 has text only on the first row of a day block, so this line separates
-                ' days.
-                If DataGridView1.Item(0, e.RowIndex).Value <> "" Then TopLineDrawSub(e, pen0)
+            If e.RowIndex = -1 Then
+                vGradientBrushSub(e, BaseMiddleColor, BaseLightColor)
 
                 PaintPartSub(e, Not (DataGridViewPaintParts.Background Or DataGridViewPaintParts.Border))
                 e.Handled = True
-                Return
+
             Else
-                If e.ColumnIndex = 1 OrElse e.ColumnIndex = 3 OrElse e.ColumnIndex = 5 OrElse e.ColumnIndex = 7 OrElse e.ColumnIndex = 9 Then
-                    RectangleFillDrawSub(e, New SolidBrush(Color.White))
-                    If DataGridView1.Item(0, e.RowIndex).Value <> "" Then TopLineDrawSub(e, pen1)
-                    ' The last column has no right line, and the final row gets a bottom line.
-                    If e.ColumnIndex <> DataGridView1.ColumnCount - 1 Then RightLineDrawSub(e, pen1)
-                    If e.RowIndex = DataGridView1.Rows.Count - 1 Then BottomLineDrawSub(e, pen1)
+                If e.ColumnIndex = 0 Then
+                    hGradientBrushSub(e, BaseMiddleColor, BaseLightColor)
+
+                    ' Column 0 has text only on the first row of a day block, so this line separates
+                    ' days.
+                    If DataGridView1.Item(0, e.RowIndex).Value <> "" Then TopLineDrawSub(e, pen0)
+
                     PaintPartSub(e, Not (DataGridViewPaintParts.Background Or DataGridViewPaintParts.Border))
                     e.Handled = True
                     Return
                 Else
-                    If DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag IsNot Nothing Then
-                        ' Characters 12 to 13 of the Tag hold the classId. 0 means no colour, and
-                        ' classId n uses classIdColor(n - 1).
-                        Dim classId = CInt(DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag.ToString.Substring(12, 2))
-                        If classId > 0 Then
-                            RectangleFillDrawSub(e, New SolidBrush(classIdColor(classId - 1)))
-                        Else
-                            RectangleFillDrawSub(e, New SolidBrush(Color.White))
-                        End If
+                    If e.ColumnIndex = 1 OrElse e.ColumnIndex = 3 OrElse e.ColumnIndex = 5 OrElse e.ColumnIndex = 7 OrElse e.ColumnIndex = 9 Then
+                        ListCellFillSub(e, Color.White)
+                        If DataGridView1.Item(0, e.RowIndex).Value <> "" Then TopLineDrawSub(e, pen1)
+                        ' The last column has no right line, and the final row gets a bottom line.
+                        If e.ColumnIndex <> DataGridView1.ColumnCount - 1 Then RightLineDrawSub(e, pen1)
+                        If e.RowIndex = DataGridView1.Rows.Count - 1 Then BottomLineDrawSub(e, pen1)
+                        PaintPartSub(e, Not (DataGridViewPaintParts.Background Or DataGridViewPaintParts.Border))
+                        e.Handled = True
+                        Return
                     Else
-                        RectangleFillDrawSub(e, New SolidBrush(Color.White))
-                    End If
+                        If DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag IsNot Nothing Then
+                            ' Characters 12 to 13 of the Tag hold the classId. 0 means no colour, and
+                            ' classId n uses classIdColor(n - 1).
+                            Dim classId = CInt(DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag.ToString.Substring(12, 2))
+                            If classId > 0 Then
+                                ListCellFillSub(e, classIdColor(classId - 1))
+                            Else
+                                ListCellFillSub(e, Color.White)
+                            End If
+                        Else
+                            ListCellFillSub(e, Color.White)
+                        End If
 
-                    If DataGridView1.Item(0, e.RowIndex).Value <> "" Then TopLineDrawSub(e, pen1)
-                    If e.ColumnIndex <> DataGridView1.ColumnCount - 1 Then RightLineDrawSub(e, pen1)
-                    If e.RowIndex = DataGridView1.Rows.Count - 1 Then BottomLineDrawSub(e, pen1)
+                        If DataGridView1.Item(0, e.RowIndex).Value <> "" Then TopLineDrawSub(e, pen1)
+                        If e.ColumnIndex <> DataGridView1.ColumnCount - 1 Then RightLineDrawSub(e, pen1)
+                        If e.RowIndex = DataGridView1.Rows.Count - 1 Then BottomLineDrawSub(e, pen1)
 
-                    If DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag IsNot Nothing Then
-                        Dim pos As String = DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag.ToString.Substring(10, 2)
-                        ' Only the block whose date equals SelDate gets the red outline, using the
-                        ' position code at characters 10 to 11.
-                        If CDate(DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag.ToString.Substring(0, 10)) = SelDate Then
-                            Select Case pos
-                                Case "01"
-                                    e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Y, e.CellBounds.Right, e.CellBounds.Y)
-                                    e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Y, e.CellBounds.Left, e.CellBounds.Bottom - 1)
-                                    e.Graphics.DrawLine(pen2, e.CellBounds.Right - 1, e.CellBounds.Y, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
-                                Case "02"
-                                    e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Y, e.CellBounds.Left, e.CellBounds.Bottom - 1)
-                                    e.Graphics.DrawLine(pen2, e.CellBounds.Right - 1, e.CellBounds.Y, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
-                                Case "03"
-                                    e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Y, e.CellBounds.Left, e.CellBounds.Bottom - 1)
-                                    e.Graphics.DrawLine(pen2, e.CellBounds.Right - 1, e.CellBounds.Y, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
-                                    e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Bottom - 1, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
-                                Case "04"
-                                    e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Y, e.CellBounds.Right, e.CellBounds.Y)
-                                    e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Y, e.CellBounds.Left, e.CellBounds.Bottom - 1)
-                                    e.Graphics.DrawLine(pen2, e.CellBounds.Right - 1, e.CellBounds.Y, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
-                                    e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Bottom - 1, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
-                            End Select
+                        If DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag IsNot Nothing Then
+                            Dim pos As String = DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag.ToString.Substring(10, 2)
+                            ' Only the block whose date equals SelDate gets the red outline, using the
+                            ' position code at characters 10 to 11.
+                            If CDate(DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag.ToString.Substring(0, 10)) = SelDate Then
+                                Select Case pos
+                                    Case "01"
+                                        e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Y, e.CellBounds.Right, e.CellBounds.Y)
+                                        e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Y, e.CellBounds.Left, e.CellBounds.Bottom - 1)
+                                        e.Graphics.DrawLine(pen2, e.CellBounds.Right - 1, e.CellBounds.Y, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
+                                    Case "02"
+                                        e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Y, e.CellBounds.Left, e.CellBounds.Bottom - 1)
+                                        e.Graphics.DrawLine(pen2, e.CellBounds.Right - 1, e.CellBounds.Y, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
+                                    Case "03"
+                                        e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Y, e.CellBounds.Left, e.CellBounds.Bottom - 1)
+                                        e.Graphics.DrawLine(pen2, e.CellBounds.Right - 1, e.CellBounds.Y, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
+                                        e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Bottom - 1, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
+                                    Case "04"
+                                        e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Y, e.CellBounds.Right, e.CellBounds.Y)
+                                        e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Y, e.CellBounds.Left, e.CellBounds.Bottom - 1)
+                                        e.Graphics.DrawLine(pen2, e.CellBounds.Right - 1, e.CellBounds.Y, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
+                                        e.Graphics.DrawLine(pen2, e.CellBounds.Left, e.CellBounds.Bottom - 1, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
+                                End Select
+                            End If
                         End If
                     End If
                 End If
-            End If
 
-            PaintPartSub(e, Not (DataGridViewPaintParts.Background Or DataGridViewPaintParts.Border))
-            e.Handled = True
-        End If
+                PaintPartSub(e, Not (DataGridViewPaintParts.Background Or DataGridViewPaintParts.Border))
+                e.Handled = True
+            End If
+        Finally
+            pen0.Dispose()
+            pen1.Dispose()
+            pen2.Dispose()
+        End Try
+    End Sub
+
+    Private Sub ListCellFillSub(e As DataGridViewCellPaintingEventArgs, fillColor As Color)
+        Using br As New SolidBrush(fillColor)
+            RectangleFillDrawSub(e, br)
+        End Using
     End Sub
 
 #Region " TreeView "
@@ -691,7 +703,7 @@ Public Class frmListView
                 ' "yy/MM/dd".
                 csInput.Text = csSelDate.ToString.Substring(2, 8) & "の" & SakuNameGetFunc(CurNodeKey) & "の入力画面に切り替える"
 
-                Dim workStr As String = DataGridView1.Item(hi.ColumnIndex, hi.RowIndex).Value.ToString
+                Dim workStr As String = Convert.ToString(DataGridView1.Item(hi.ColumnIndex, hi.RowIndex).Value)
                 ' Long entry text is cut to 10 characters for the menu label.
                 If workStr.Length > 10 Then
                     workStr = workStr.Substring(0, 10) & "..."
@@ -714,15 +726,16 @@ Public Class frmListView
                 frmMDIForm.ViewOpenSub(0)
             Case "csHukusya"
                 ContextMenuStrip1.Close()
-                If MsgBox("複写していいですか？", vbYesNo + vbQuestion + MsgBoxStyle.MsgBoxSetForeground, MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+                If MsgBox("複写していいですか？", vbYesNo + vbQuestion + MsgBoxStyle.MsgBoxSetForeground, "徒然MyGarden.NX") = MsgBoxResult.Yes Then
                     ' htSave is the cell under the right-click. The menu item is clicked later,
                     ' when the mouse may be elsewhere.
-                    Dim workStr As String = DataGridView1.Item(htSave.ColumnIndex, htSave.RowIndex).Value.ToString
+                    Dim workStr As String = Convert.ToString(DataGridView1.Item(htSave.ColumnIndex, htSave.RowIndex).Value)
                     Dim classId As String = DataGridView1.Item(htSave.ColumnIndex, htSave.RowIndex).Tag.ToString.Substring(12, 2)
                     ' AddYears(1) turns 2/29 into 2/28 of the following year.
                     DiaryAddSub(CurNodeKey, csSelDate.AddYears(1), workStr, CInt(classId))
                     ' The grid is rebuilt so the copied entry appears if the target year is on
                     ' screen.
+                    FirstRowIdx = DataGridView1.FirstDisplayedScrollingRowIndex
                     DataReadAndDispSub()
                 End If
             Case "csCancel"
