@@ -132,6 +132,17 @@ Public Class frmPhotoView
 
         Cursor.Current = Cursors.WaitCursor
 
+        ' The photos loaded by the previous fill are released, the template's included.
+        For ii = PicBox1.GetUpperBound(0) To 0 Step -1
+            If PicBox1(ii).Tag IsNot Nothing Then
+                Dim oldImage As Image = PicBox1(ii).InitialImage
+                PicBox1(ii).Image = Nothing
+                PicBox1(ii).InitialImage = Nothing
+                PicBox1(ii).Tag = Nothing
+                If oldImage IsNot Nothing Then oldImage.Dispose()
+            End If
+        Next
+
         ' Index 0 is the designer template, which is kept and reused. Only the boxes added for the
         ' previous selection are disposed, from the top down.
         For ii = GRPBox.GetUpperBound(0) To 1 Step -1
@@ -335,7 +346,6 @@ Public Class frmPhotoView
             If topDate > endDate Then
                 endDate = topDate
             End If
-            frmDate.Dispose()
 
             DateSelBtn1.Text = topDate.ToString("yyyy/M/d")
 
@@ -344,6 +354,7 @@ Public Class frmPhotoView
             PhotoEditSub()
 
         End If
+        frmDate.Dispose()
 
     End Sub
 
@@ -363,7 +374,6 @@ Public Class frmPhotoView
             If topDate > endDate Then
                 topDate = endDate
             End If
-            frmDate.Dispose()
 
             DateSelBtn1.Text = topDate.ToString("yyyy/M/d")
 
@@ -372,6 +382,7 @@ Public Class frmPhotoView
             PhotoEditSub()
 
         End If
+        frmDate.Dispose()
 
     End Sub
 
@@ -396,7 +407,7 @@ Public Class frmPhotoView
 
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
             fmPhotoPopup.fNameLink = CType(sender, PictureBox).Tag
-            fmPhotoPopup.ImageLink = CType(sender, PictureBox).Image
+            fmPhotoPopup.ImageLink = CType(sender, PictureBox).InitialImage
             fmPhotoPopup.Text = "この画面は画面上をクリックすると閉じます"
             fmPhotoPopup.ShowDialog()
             Exit Sub
@@ -437,10 +448,10 @@ Public Class frmPhotoView
 
         If (e.Button And MouseButtons.Right) = MouseButtons.Right Then
 
-            ' The array index comes from the last three characters of the control name, for
-            ' example "PictureBox1_012" gives 12. Names built in PicControlCreateSub must keep
-            ' this three-digit suffix so that it matches the index.
-            Dim p As Integer = CInt(Microsoft.VisualBasic.Right(CType(sender, PictureBox).Name, 3))
+            ' The array index comes from the digits after the last underscore of the control name,
+            ' for example "PictureBox1_012" gives 12. Names built in PicControlCreateSub must keep
+            ' this numeric suffix so that it matches the index.
+            Dim p As Integer = CInt(CType(sender, PictureBox).Name.Substring(CType(sender, PictureBox).Name.LastIndexOf("_") + 1))
 
             csSelDate = GRPBox(p).Text
 
