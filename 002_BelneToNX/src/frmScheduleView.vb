@@ -206,7 +206,9 @@ Public Class frmScheduleView
                 ' left instead of 30.
                 If classIdAM > 0 Then
                     Try
-                        e.Graphics.DrawImage(New Bitmap(wData.WeatherMarkPro, 22, 22), e.CellBounds.X + 5, e.CellBounds.Y + 22)
+                        Using MarkBmp As New Bitmap(wData.WeatherMarkPro, 22, 22)
+                            e.Graphics.DrawImage(MarkBmp, e.CellBounds.X + 5, e.CellBounds.Y + 22)
+                        End Using
                     Catch ex As Exception
                     End Try
                 End If
@@ -218,9 +220,11 @@ Public Class frmScheduleView
                 SekkiText = SekkiZasetuGetFunc(topDate.AddDays(e.ColumnIndex - 3)) ' 二十四節気を取得
                 KinenText = kinenFileReadEnginefunction(topDate.AddDays(e.ColumnIndex - 3)) ' 暦を取得する
 
-                TextRenderer.DrawText(e.Graphics, SekkiText & CStr(IIf(SekkiText <> "", "  ", "")) & KinenText, New Font("メイリオ", 9),
-                                      New Rectangle(CInt(e.CellBounds.X + IIf(classIdAM > 0, 30, 10)), e.CellBounds.Y + 26, e.CellBounds.Width, e.CellBounds.Height),
-                                      Color.Black, TextFormatFlags.Default)
+                Using SekkiFont As New Font("メイリオ", 9)
+                    TextRenderer.DrawText(e.Graphics, SekkiText & CStr(IIf(SekkiText <> "", "  ", "")) & KinenText, SekkiFont,
+                                          New Rectangle(CInt(e.CellBounds.X + IIf(classIdAM > 0, 30, 10)), e.CellBounds.Y + 26, e.CellBounds.Width, e.CellBounds.Height),
+                                          Color.Black, TextFormatFlags.Default)
+                End Using
             End If
 
             ' セル外の罫線設定 
@@ -242,6 +246,7 @@ Public Class frmScheduleView
                     Call LeftLineDrawSub(e, MainPen)
                     Call TopLineDrawSub(e, MainPen)
                     Call RightLineDrawSub(e, MainPen)
+                    MainPen.Dispose()
                 Case DataGridView1.ColumnCount - 1
                     Call LeftLineDrawSub(e, Pen1)
                     Call TopLineDrawSub(e, Pen1)
@@ -253,6 +258,7 @@ Public Class frmScheduleView
             ' painted here, and Handled stops the default painting.
             PaintPartSub(e, Not (DataGridViewPaintParts.Background Or DataGridViewPaintParts.Border))
             e.Handled = True
+            Pen1.Dispose()
 
         ElseIf (e.ColumnIndex = -1) Then ' 行ヘッダー列
 
@@ -286,15 +292,18 @@ Public Class frmScheduleView
                 If wDataRowIdx2 > 0 Then
                     Brush2 = New SolidBrush(classIdColor(wDataRowIdx2 - 1))
                 Else
-                    Brush2 = IIf(wMarkFlag2 = "有", New SolidBrush(InputBackColor), New SolidBrush(Color.White))
+                    Brush2 = If(wMarkFlag2 = "有", New SolidBrush(InputBackColor), New SolidBrush(Color.White))
                 End If
 
                 Call RectangleFillDrawSub(e, Brush2)
+                Brush2.Dispose()
 
                 '選択中の栽培予定に直接入力中のセルだった場合
                 If wStrSakuKey2 = SelSakuKey AndAlso wMarkFlag2 = "無" Then
                     'セルの背景を淡い赤にする
-                    Call RectangleFillDrawSub(e, New SolidBrush(SelRowBgColor))
+                    Using SelBrush As New SolidBrush(SelRowBgColor)
+                        Call RectangleFillDrawSub(e, SelBrush)
+                    End Using
                 End If
 
                 ' 枠線表示（外側）
@@ -321,6 +330,9 @@ Public Class frmScheduleView
 
                 PaintPartSub(e, Not (DataGridViewPaintParts.Background Or DataGridViewPaintParts.Border))
                 e.Handled = True
+                Pen2.Dispose()
+                WhitePen.Dispose()
+                MainGPen.Dispose()
                 Exit Sub
             End If
 
@@ -340,15 +352,18 @@ Public Class frmScheduleView
             If wDataRowIdx > 0 Then
                 Brush3 = New SolidBrush(classIdColor(wDataRowIdx - 1))
             Else
-                Brush3 = IIf(wMarkFlag = "有", New SolidBrush(InputBackColor), New SolidBrush(Color.White))
+                Brush3 = If(wMarkFlag = "有", New SolidBrush(InputBackColor), New SolidBrush(Color.White))
             End If
 
             Call RectangleFillDrawSub(e, Brush3)
+            Brush3.Dispose()
 
             '選択中の栽培予定に直接入力中のセルだった場合
             If wStrSakuKey = SelSakuKey AndAlso wMarkFlag = "無" Then
                 'セルの背景を淡い赤にする
-                Call RectangleFillDrawSub(e, New SolidBrush(SelRowBgColor))
+                Using SelBrush As New SolidBrush(SelRowBgColor)
+                    Call RectangleFillDrawSub(e, SelBrush)
+                End Using
             End If
 
             ' 枠線表示
@@ -403,7 +418,11 @@ Public Class frmScheduleView
 
             PaintPartSub(e, Not (DataGridViewPaintParts.Background Or DataGridViewPaintParts.Border))
             e.Handled = True
+            Pen1.Dispose()
+            MainPen.Dispose()
         End If
+        WhitePen.Dispose()
+        MainGPen.Dispose()
     End Sub
 
     ''' <summary>
@@ -431,6 +450,7 @@ Public Class frmScheduleView
             Case "04"
                 Call RectangleDrawSub(e, Pen1)
         End Select
+        Pen1.Dispose()
     End Sub
 
     Private Sub BackBtn3_Click(sender As Object, e As EventArgs) Handles BackBtn3.Click
@@ -547,6 +567,8 @@ Public Class frmScheduleView
             DiaryInput.Dispose()
 
             Call DataReadAndEditSub()
+        Else
+            DiaryInput.Dispose()
         End If
     End Sub
 
@@ -631,7 +653,7 @@ Public Class frmScheduleView
                     SelRow = -1    'Drag%Drop用の選択状態の行番号
                 Case 0 To 2  ' 経過済み部分
                     If DataGridView1.Item(e.ColumnIndex, e.RowIndex).Value = "" Then Exit Sub
-                    SelStaDate = CDate(DataGridView1.Item(e.ColumnIndex, e.RowIndex).Value.ToString.Substring(1, 8))
+                    SelStaDate = CDate(DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag.ToString.Substring(13, 10))
                     If (DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag.ToString.Substring(0, 5) = SelSakuKey) AndAlso _
                                 (e.ColumnIndex = SelCol) AndAlso (e.RowIndex = SelRow) Then
                         SelDate = Nothing
@@ -646,7 +668,7 @@ Public Class frmScheduleView
                     End If
                 Case DataGridView1.ColumnCount - 1
                     If DataGridView1.Item(e.ColumnIndex, e.RowIndex).Value = "" Then Exit Sub
-                    SelEndDate = CDate(DataGridView1.Item(e.ColumnIndex, e.RowIndex).Value.ToString.Substring(1, 8))
+                    SelEndDate = CDate(DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag.ToString.Substring(13, 10))
                     If DataGridView1.Item(e.ColumnIndex, e.RowIndex).Tag.ToString.Substring(0, 5) = SelSakuKey _
                                     AndAlso e.ColumnIndex = SelCol _
                                     AndAlso e.RowIndex = SelRow Then
@@ -1546,6 +1568,7 @@ Public Class frmScheduleView
         If dragBox <> Rectangle.Empty And Not dragBox.Contains(e.X, e.Y) Then
             '起こす行動は[Enum DragDropEffects Move]（移動）
             DataGridView1.DoDragDrop("", DragDropEffects.Move)
+            srcSakuKey = Nothing
 
         End If
     End Sub
