@@ -212,7 +212,9 @@ Public Class frmSummaryView
                     If wNo > 0 Then
                         ' The 22 by 22 mark sits 90 pixels in. The note text starts at 115 when a
                         ' mark is drawn and at 90 when not.
-                        e.Graphics.DrawImage(New Bitmap(wthr.WeatherMarkPro, 22, 22), e.CellBounds.X + 90, e.CellBounds.Y + 1)
+                        Using wMarkBmp As New Bitmap(wthr.WeatherMarkPro, 22, 22)
+                            e.Graphics.DrawImage(wMarkBmp, e.CellBounds.X + 90, e.CellBounds.Y + 1)
+                        End Using
                     End If
                     wthr = Nothing
 
@@ -243,16 +245,20 @@ Public Class frmSummaryView
 
 
                     ' 節気雑節記念日祝日
+                    Dim wFont As New Font("メイリオ", 9)
                     TextRenderer.DrawText(e.Graphics,
                     sSekki & IIf(sSekki <> "", "  ", "") & sYasumi,
-                    New Font("メイリオ", 9),
+                    wFont,
                     New Rectangle(e.CellBounds.X + IIf(wNo > 0, 115, 90),
                         e.CellBounds.Y + 3, e.CellBounds.Width, e.CellBounds.Height),
                     Color.Black, TextFormatFlags.Default)
+                    wFont.Dispose()
 
                     e.Handled = True
                 Else
-                    Call RectangleFillDrawSub(e, New SolidBrush(Color.White))
+                    Dim wFillBrush As New SolidBrush(Color.White)
+                    Call RectangleFillDrawSub(e, wFillBrush)
+                    wFillBrush.Dispose()
                     Call TopLineDrawSub(e, wWhitePen)
                     Call RightLineDrawSub(e, wWhitePen)
                     If e.RowIndex = Me.DataGridView1.Rows.Count - 1 Then
@@ -282,9 +288,10 @@ Public Class frmSummaryView
                 If kensakuId > 0 Then
                     btName = New SolidBrush(classIdColor(kensakuId - 1))
                 Else
-                    btName = IIf(classId <> "", New SolidBrush(InputBackColor), New SolidBrush(Color.White))
+                    btName = If(classId <> "", New SolidBrush(InputBackColor), New SolidBrush(Color.White))
                 End If
                 Call RectangleFillDrawSub(e, btName)
+                btName.Dispose()
 
                 If e.RowIndex = Me.DataGridView1.Rows.Count - 1 Then
                     Call BottomLineDrawSub(e, wWhitePen)
@@ -319,6 +326,9 @@ Public Class frmSummaryView
                 e.Handled = True
             End If
         End If
+        wBasePen.Dispose()
+        wWhitePen.Dispose()
+        wRedPen.Dispose()
     End Sub
 
     Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
@@ -412,10 +422,10 @@ Public Class frmSummaryView
         ' A DateLink equal to Nothing, which is Date.MinValue, leaves the range as it was.
         If frmDateSelect.DateLink <> Nothing Then
             topDate = frmDateSelect.DateLink
-            frmDateSelect.Dispose()
             'データグリッドビューの再設定
             DataReadAndEditSub()
         End If
+        frmDateSelect.Dispose()
     End Sub
 
     Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
@@ -597,9 +607,9 @@ Public Class frmSummaryView
 
                                 idx = Array.IndexOf(SakuKeys, nTukey)
                                 ' Records whose key is not in SakuKeys are skipped. Once a plot
-                                ' has as many columns as ComboBox2 allows, its later records are
-                                ' skipped too.
-                                If idx >= 0 AndAlso SakuColTbl(idx) < CInt(Me.ComboBox2.Text) Then
+                                ' has as many columns as ComboBox2 allows, its records of later
+                                ' dates are skipped too.
+                                If idx >= 0 AndAlso (SakuColTbl(idx) < CInt(Me.ComboBox2.Text) OrElse (nBunseki <> 0 AndAlso SakuDataTbl(idx, SakuColTbl(idx) - 1, 0).StartsWith(dd & vbTab))) Then
                                     If SakuDataTbl.GetUpperBound(2) < nBunseki Then
                                         ' Only the last dimension can grow with ReDim Preserve,
                                         ' which is why the 分類 number is the third index. The table
@@ -632,14 +642,14 @@ Public Class frmSummaryView
         ReDim SakuMaxKensu(SakuCtr)
 
         Array.Clear(SakuMaxKensu, 0, SakuMaxKensu.Length)
-        ' SakuMaxKensu ends up as the largest number of filled slots in any one column of the
+        ' SakuMaxKensu ends up as one more than the highest filled slot in any one column of the
         ' plot. That is the number of entry rows the plot gets under its date row.
         For sakuidx As Integer = 0 To SakuCtr
             For iw1 As Integer = 0 To SakuDataTbl.GetUpperBound(1)
                 Dim maxKensu As Integer = 0
                 For iw2 As Integer = 0 To SakuDataTbl.GetUpperBound(2)
                     If SakuDataTbl(sakuidx, iw1, iw2) <> "" Then
-                        maxKensu += 1
+                        maxKensu = iw2 + 1
                     End If
                 Next iw2
                 If SakuMaxKensu(sakuidx) < maxKensu Then
@@ -690,6 +700,7 @@ Public Class frmSummaryView
         ' value, so every header is cleared before the plot names go in.
         For i As Integer = 0 To Me.DataGridView1.RowCount - 1
             Me.DataGridView1.Rows(i).HeaderCell.Value = ""
+            Me.DataGridView1.Rows(i).HeaderCell.Tag = ""
         Next
 
         idx = 0
@@ -899,8 +910,8 @@ Public Class frmSummaryView
 
         ' Restores the row saved before the rebuild; -1 after a tab change leaves the grid at the
         ' top.
-        If FirstRowIdx >= 0 Then
-            Me.DataGridView1.FirstDisplayedScrollingRowIndex = FirstRowIdx
+        If FirstRowIdx >= 0 AndAlso Me.DataGridView1.RowCount > 0 Then
+            Me.DataGridView1.FirstDisplayedScrollingRowIndex = Math.Min(FirstRowIdx, Me.DataGridView1.RowCount - 1)
         End If
 
         Label1.Visible = False
