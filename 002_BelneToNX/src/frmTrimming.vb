@@ -20,8 +20,8 @@ Public Class frmTrimming
     Private x2 As Integer = -1
     Private y2 As Integer = -1
     ''' <summary>
-    ''' Whole-number percentage of the display width to the photo width; it is used both to scale
-    ''' the display and to map the rectangle back to photo pixels.
+    ''' Whole-number percentage of the display width to the photo width; it is used to scale
+    ''' the display.
     ''' </summary>
     Private Zooms As Integer = 100              ' 原画に対するズーム率
 
@@ -108,6 +108,8 @@ Public Class frmTrimming
             If (x2 < PictureBox1.Width) Then
                 e.Graphics.FillRectangle(b, x2, 0, PictureBox1.Width - x2, PictureBox1.Height)
             End If
+            b.Dispose()
+            p.Dispose()
         End If
     End Sub
 
@@ -340,6 +342,7 @@ Public Class frmTrimming
                 PhotoFitAndLocationSub()
                 ' トリミング初期化サブルーチン
                 TrimmingInitSub()
+                tsSave.Enabled = UpdateFlag
             End If
         End If
     End Sub
@@ -443,16 +446,18 @@ Public Class frmTrimming
     ' トリミング・ルーチン
     Private Sub mnTrimmingSub()
         Dim croppedBmap As Bitmap
-        ' Maps display pixels back to photo pixels: at Zooms 50 a 200×150 selection at (40,30)
-        ' becomes a 400×300 bitmap cut from (80,60). Because Zooms is a whole number, the edges
-        ' can be off by a few photo pixels.
-        croppedBmap = New Bitmap(CInt((x2 - x1) * 100 / Zooms), CInt((y2 - y1) * 100 / Zooms))
+        ' Maps display pixels back to photo pixels: at half scale a 200×150 selection at (40,30)
+        ' becomes a 400×300 bitmap cut from (80,60). The exact ratio of photo size to display size
+        ' is used, not the rounded Zooms value.
+        Dim sx As Double = curImage.Width / PictureBox1.ClientSize.Width
+        Dim sy As Double = curImage.Height / PictureBox1.ClientSize.Height
+        croppedBmap = New Bitmap(CInt((x2 - x1) * sx), CInt((y2 - y1) * sy))
         Dim g As Graphics = Graphics.FromImage(croppedBmap)
 
         ' 描画先とするImageオブジェクトを作成
         g.DrawImage(curImage, _
                     New Rectangle(0, 0, croppedBmap.Width, croppedBmap.Height), _
-                    New Rectangle(CInt(x1 * 100 / Zooms), CInt(y1 * 100 / Zooms), CInt((x2 - x1) * 100 / Zooms), CInt((y2 - y1) * 100 / Zooms)), _
+                    New Rectangle(CInt(x1 * sx), CInt(y1 * sy), CInt((x2 - x1) * sx), CInt((y2 - y1) * sy)), _
                     GraphicsUnit.Pixel)
         '　イメージオブジェクトの変更
         curImage = New Bitmap(croppedBmap)
@@ -477,7 +482,9 @@ Public Class frmTrimming
         PictureBox1.Top = CInt((Panel1.Height - 4 - PictureBox1.Height) / 2)
         ' The shown bitmap is rebuilt at the rounded Zooms value: a 3000 px wide photo in a 1000
         ' px box gives Zooms 33 and a 990 px bitmap, which StretchImage then fills out to the box.
+        Dim oldImage As Image = PictureBox1.Image
         PictureBox1.Image = New Bitmap(curImage, CInt(curImage.Width * (Zooms / 100)), CInt(curImage.Height * (Zooms / 100)))
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         PictureBox2.Visible = True
         ' The two strips sit along the right and bottom edges of the photo, offset 2 px from the
         ' top and left.
