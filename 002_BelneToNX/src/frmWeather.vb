@@ -40,7 +40,9 @@ Public Class frmWeather
         If WeatherIdx > 0 Then
             If WeatherIdx = WeatherImageNumber + 1 Then
                 ' 枠を描く
-                e.Graphics.DrawRectangle(New Pen(Color.Red, 3), New Rectangle(New Point(0, 0), New Size(Picture1(WeatherIdx - 1).Width - 1, Picture1(WeatherIdx - 1).Height - 1)))
+                Using framePen As New Pen(Color.Red, 3)
+                    e.Graphics.DrawRectangle(framePen, New Rectangle(New Point(0, 0), New Size(Picture1(WeatherIdx - 1).Width - 1, Picture1(WeatherIdx - 1).Height - 1)))
+                End Using
             End If
         End If
     End Sub
@@ -110,7 +112,7 @@ Public Class frmWeather
 
         ' When the box is unchecked, every icon is repainted so the red frame moves to the new
         ' choice. When it is checked, clicking an icon saves at once and closes the form.
-        If Not CheckBox1.Checked Then
+        If Not CheckBox1.Checked OrElse WeatherIdx = 0 Then
             ' 全てのPictureBoxを再描画
             For ix As Int32 = 0 To Picture1.GetUpperBound(0)
                 Picture1(ix).Invalidate()
@@ -289,8 +291,8 @@ Public Class frmWeather
                 ComboBox1.Items.Add(ix.ToString("0"))
             Next
         Else
-            For ix As Single = KionLLimiter To KionHLimiter Step 0.1
-                ComboBox1.Items.Add(ix.ToString("0.0"))
+            For ix As Int32 = CInt(KionLLimiter * 10) To CInt(KionHLimiter * 10)
+                ComboBox1.Items.Add((ix / 10).ToString("0.0"))
             Next
         End If
         ' This reselects KionL, which is changed only by a save, a clear or the caller. A rebuild
@@ -305,8 +307,8 @@ Public Class frmWeather
                 ComboBox2.Items.Add(ix.ToString("0"))
             Next
         Else
-            For ix As Single = KionHLimiter To KionLLimiter Step -0.1
-                ComboBox2.Items.Add(ix.ToString("0.0"))
+            For ix As Int32 = CInt(KionHLimiter * 10) To CInt(KionLLimiter * 10) Step -1
+                ComboBox2.Items.Add((ix / 10).ToString("0.0"))
             Next
         End If
         ComboBox2.Text = KionH
