@@ -368,7 +368,7 @@ Public Class frm菜園Layout
                     hBar.Visible = False
                     e.Effect = DragDropEffects.None
                 End If
-            ElseIf Not sourceNode Is targetNode Then
+            ElseIf Not sourceNode Is targetNode AndAlso Not targetNode.Parent Is Nothing Then
                 If Not targetNode Is sourceNode.PrevNode Then
                     hBar.Location = New Point(targetNode.Bounds.X - 20 * perDPIX, targetNode.Bounds.Bottom)
                     hBar.Visible = True
@@ -422,7 +422,7 @@ Public Class frm菜園Layout
 
     Private Sub TreeView1_DragLeave(sender As Object, e As EventArgs) Handles TreeView1.DragLeave
 
-        nodeSave.BackColor = Color.White
+        If Not nodeSave Is Nothing Then nodeSave.BackColor = Color.White
 
         hBar.Visible = False
     End Sub
@@ -750,7 +750,7 @@ Public Class frm菜園Layout
                 End If
             Next
             csTabPageAdd.Enabled = True
-            csTabHenko.Enabled = True
+            csTabHenko.Enabled = (SelTabIndex <> -1)
             ' Deleting is allowed only on the last tab, and only when more than one tab exists.
             csTabDelete.Enabled = CBool(IIf(SelTabIndex = TabControl1.TabCount - 1 AndAlso TabControl1.TabCount > 1, True, False))
 
@@ -793,6 +793,10 @@ Public Class frm菜園Layout
                 If MsgBox("「" & TabControl1.TabPages(SelTabIndex).Text & "」を削除します。いいですか？",
                            MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxSetForeground,
                            "徒然MyGarden.NX") = MsgBoxResult.Yes Then
+                    If SelTabIndex = CurTabIndex Then
+                        UpdateFlag = False
+                        TabControl1.SelectedIndex = SelTabIndex - 1
+                    End If
                     TabControl1.TabPages.RemoveAt(SelTabIndex)
                     LayoutPageNodeDeleteSub(SelTabIndex)
                 End If
@@ -1141,7 +1145,7 @@ Public Class frm菜園Layout
                 End If
 
             End If
-            If CurBgColor <> Color.White Then
+            If CurBgColor.ToArgb() <> Color.White.ToArgb() Then
                 Call TextSetSub(CurBgColor, CurSakuName)
             Else
                 DataGridView1.Item(e.ColumnIndex, e.RowIndex).Value = ""
@@ -1269,9 +1273,9 @@ Public Class frm菜園Layout
             DataGridView1.ScrollBars = ScrollBars.Horizontal
             DataGridView1.BorderStyle = BorderStyle.None
             ' For example, with a right limit of 645, Left 198, row headers 45 and a column width
-            ' of 50: (645 - 198 - 45) / 50 = 8.04, so CInt gives 8 columns. CInt rounds to
-            ' nearest, so 8.6 would give 9.
-            gColLim = CInt((formClientRight - DataGridView1.Left - DataGridView1.RowHeadersWidth) / ColWidth)
+            ' of 50: (645 - 198 - 45) / 50 = 8.04, so 8 columns fit. The quotient is rounded
+            ' down, so 8.6 also gives 8.
+            gColLim = CInt(Math.Floor((formClientRight - DataGridView1.Left - DataGridView1.RowHeadersWidth) / ColWidth))
             DataGridView1.Width = DataGridView1.RowHeadersWidth + ColWidth * gColLim
             DataGridView1.Height = CInt(DataGridView1.Height + 16 * perDPIY)
 
@@ -1280,7 +1284,7 @@ Public Class frm菜園Layout
             '縦のスクロールバーが必要な場合
             DataGridView1.ScrollBars = ScrollBars.Vertical
             DataGridView1.BorderStyle = BorderStyle.None
-            gRowLim = CInt((formClientBottom - DataGridView1.Top - DataGridView1.ColumnHeadersHeight) / RowHeight)
+            gRowLim = CInt(Math.Floor((formClientBottom - DataGridView1.Top - DataGridView1.ColumnHeadersHeight) / RowHeight))
             DataGridView1.Height = DataGridView1.ColumnHeadersHeight + RowHeight * gRowLim
             DataGridView1.Width = CInt(DataGridView1.Width + 16 * perDPIX)
 
@@ -1288,11 +1292,11 @@ Public Class frm菜園Layout
             DataGridView1.ScrollBars = ScrollBars.Both
             DataGridView1.BorderStyle = BorderStyle.None
 
-            gColLim = CInt((formClientRight - DataGridView1.Left - DataGridView1.RowHeadersWidth) / ColWidth)
+            gColLim = CInt(Math.Floor((formClientRight - DataGridView1.Left - DataGridView1.RowHeadersWidth) / ColWidth))
 
             DataGridView1.Width = DataGridView1.RowHeadersWidth + ColWidth * gColLim
 
-            gRowLim = CInt((formClientBottom - DataGridView1.Top - DataGridView1.ColumnHeadersHeight) / RowHeight)
+            gRowLim = CInt(Math.Floor((formClientBottom - DataGridView1.Top - DataGridView1.ColumnHeadersHeight) / RowHeight))
 
             DataGridView1.Height = DataGridView1.ColumnHeadersHeight + RowHeight * gRowLim
 
@@ -1694,6 +1698,8 @@ Public Class frm菜園Layout
 
             e.Handled = True
         End If
+        myPen1.Dispose()
+        myPen3.Dispose()
 
     End Sub
 #End Region
