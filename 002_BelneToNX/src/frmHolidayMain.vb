@@ -44,7 +44,7 @@ Public Class frmHolidayMain
             Try
                 xmlHoDoc.Save(holidayXmlFile)
                 updateFlag = False
-            Catch ex As XmlException
+            Catch ex As Exception When TypeOf ex Is XmlException OrElse TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
                 MsgBox("休日XMLファイルの更新の際エラーが発生しました。" & vbCrLf & vbCrLf & ex.ToString, MsgBoxStyle.Question Or MsgBoxStyle.Critical Or MsgBoxStyle.MsgBoxSetForeground, "徒然MyGarden.NX")
             End Try
         End If

@@ -74,12 +74,12 @@ Public Class frmSekkiMain
             Exit Sub
         End If
 
-        ' The file is written only when something changed. Only XmlException is caught, and the
-        ' dialog still closes after the message.
+        ' The file is written only when something changed. An XML, I/O or access error is shown,
+        ' and the dialog still closes after the message.
         If updateFlag = True Then
             Try
                 xmlSekDoc.Save(SekkiXmlFile)
-            Catch ex As XmlException
+            Catch ex As Exception When TypeOf ex Is XmlException OrElse TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
                 MsgBox("二十四節季XMLファイルの更新の際エラーが発生しました。" & vbCrLf & vbCrLf & ex.ToString, MsgBoxStyle.Question Or MsgBoxStyle.Critical Or MsgBoxStyle.MsgBoxSetForeground, "徒然MyGarden.NX")
             End Try
 
