@@ -88,5 +88,10 @@ Public Class InputViewTests
         ' Redone: the move again.
         doRedoSub()
         Assert.Equal({"00002" & vbTab & "0" & vbTab & "種まき" & vbTab & "0"}, Diary(d2))
+
+        ' A new edit after an undo ends the history, so the undone paste can't be redone over it.
+        doUndoSub()
+        CellEndEditSub(d1, 2, "", "収穫")
+        Assert.False(f.RedoBtn.Enabled)
     End Sub
 End Class

@@ -43,6 +43,26 @@ Public Class ViewJobTests
     End Sub
 
     <Fact>
+    Public Sub ScheduleViewSelectsAnEntryOfAPastBinAndOfTheLaterColumn()
+        ' Planned today for days after next month's start, which the view then shows first.
+        Dim past As Date = Today.AddMonths(1).AddDays(-3), later As Date = Today.AddDays(40)
+        DiaryAddSub("00002", past, "経過確認", 0)
+        DiaryAddSub("00002", later, "以降確認", 0)
+        Mdi.Show()
+        Mdi.ViewOpenSub(3)
+        Dim f As frmScheduleView = BelneTo.NX.My.MyProject.Forms.frmScheduleView
+        f.goNextBackSub(30)
+        Dim g As DataGridView = f.DataGridView1
+        Dim selDate As FieldInfo = GetType(frmScheduleView).GetField("SelDate", BindingFlags.Instance Or BindingFlags.NonPublic)
+        ' The bin of one to seven days back and the later column show "●MM/dd text" and "■MM/dd text".
+        For Each c In {(2, "経過確認", past), (g.ColumnCount - 1, "以降確認", later)}
+            Dim row As Integer = Array.FindIndex(Values(g, c.Item1), Function(v) CStr(v).EndsWith(c.Item2))
+            Raise(g, "OnCellClick", New DataGridViewCellEventArgs(c.Item1, row))
+            Assert.Equal(c.Item3, selDate.GetValue(f))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub SummaryViewShowsAnEntryUnderItsCrop()
         DiaryAddSub("00003", Today.AddDays(3), "サマリー確認", 0)
         Mdi.Show()
@@ -52,6 +72,23 @@ Public Class ViewJobTests
         Dim i As Integer = Array.IndexOf(Values(g), "○サマリー確認")
         Assert.True(i >= 0)
         Assert.Equal("きゅうり", g.Rows(i \ g.ColumnCount - 1).HeaderCell.Value)
+    End Sub
+
+    <Fact>
+    Public Sub SummaryViewShowsEveryEntryOfItsLastColumn()
+        ' Two entries a day on as many days as the view has columns (10), two years on.
+        Dim first As Date = Today.AddYears(2)
+        For i As Integer = 0 To 9
+            DiaryAddSub("00002", first.AddDays(i), "一件目" & i, 0)
+            DiaryAddSub("00002", first.AddDays(i), "二件目" & i, 0)
+        Next
+        Mdi.Show()
+        Mdi.ViewOpenSub(6)
+        Dim f As frmSummaryView = BelneTo.NX.My.MyProject.Forms.frmSummaryView
+        f.goNextBackSub(4)
+        f.goNextBackSub(4)
+        Assert.Contains("○一件目9", Values(f.DataGridView1))
+        Assert.Contains("○二件目9", Values(f.DataGridView1))
     End Sub
 
     <Fact>
