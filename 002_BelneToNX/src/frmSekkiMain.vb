@@ -401,7 +401,7 @@ Public Class frmSekkiMain
                 idx2 = CInt(Int(idx1 / 7))
                 idx2 = idx1 - (idx2 * 7) + 1
 
-                .Columns(idx1).HeaderText = WeekdayName(idx2, False, FirstDayOfWeek.System).Substring(0, 1)
+                .Columns(idx1).HeaderText = WeekdayName(idx2, False, FirstDayOfWeek.Sunday).Substring(0, 1)
 
                 .Columns(idx1).HeaderCell.Style.ForeColor = Color.Black
                 If idx2 = 7 Then .Columns(idx1).HeaderCell.Style.ForeColor = Color.Blue
