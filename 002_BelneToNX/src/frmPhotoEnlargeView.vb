@@ -117,8 +117,9 @@ Public Class frmPhotoEnlargeView
     Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' LoadSw becomes True only at the end of Shown. Resize fires during Load, when Width and
         ' Height are restored, before orgImage and the thumbnails exist, and WinFitZoomHi needs
-        ' orgImage.
-        If LoadSw = False Then Return
+        ' orgImage. A minimized window has no area to fit, so the last fit is kept until it is
+        ' restored.
+        If LoadSw = False OrElse Me.WindowState = FormWindowState.Minimized Then Return
 
         areaWidth = ClientRectangle.Width
         areaHeight = ClientRectangle.Height - StatusStrip1.Height - Label1.Height - Panel2.Height - ToolStrip1.Height
@@ -237,17 +238,18 @@ Public Class frmPhotoEnlargeView
                 tsSlide.Enabled() = Timer2.Enabled()
                 If Timer2.Enabled = True Then
                     ' On resume, the first photo change waits only for the seconds left. With
-                    ' SlideCycle 5, paused at mCtr 3, the interval becomes 2000 ms. Timer1_Tick
-                    ' restores the full interval.
-                    Timer1.Interval = (SlideCycle - mCtr) * 1000    ' 1秒刻みの処理を秒遅れで設定
+                    ' SlideCycle 5, paused at mCtr 3, the interval becomes 2000 ms; with none left
+                    ' (the cycle lowered while paused), 1000 ms. Timer1_Tick restores the full interval.
+                    Timer1.Interval = Math.Max(SlideCycle - mCtr, 1) * 1000    ' 1秒刻みの処理を秒遅れで設定
                 End If
         End Select
     End Sub                                                         ' ツールバーのクリック処理 End
 
     ' ズームイン・ズームアウト処理
     Private Sub doSmallLargeSub(ByVal kizami As Integer)
-        Dim setZoom As Integer
-        ' Zoom is kept between 10 and 300 percent. For example, pZoom 12 with -5 gives 10.
+        Dim setZoom As Integer = pZoom
+        ' Zoom is kept between 10 and 300 percent. For example, pZoom 12 with -5 gives 10. A step
+        ' of 0, as from a wheel turned less than a notch, leaves it as it is.
         Select Case kizami
             Case Is < 0                                         ' ズームアウト
                 setZoom = pZoom + kizami
@@ -678,13 +680,13 @@ Public Class frmPhotoEnlargeView
         Dim dy As Integer
         ' The scroll value moves opposite to the pointer, so the photo follows the hand. For
         ' example, with verticalTop 200 and the pointer 30 pixels lower, dy is 170. Negative
-        ' results are not applied.
+        ' results and results past the scroll range are not applied.
         dy = verticalTop - (Panel1.PointToClient(PictureBox6.PointToScreen(New Point(e.X, e.Y))).Y - mStartPoint.Y)
-        If Panel1.VerticalScroll.Visible = True AndAlso dy >= 0 Then
+        If Panel1.VerticalScroll.Visible = True AndAlso dy >= 0 AndAlso dy <= Panel1.VerticalScroll.Maximum Then
             Panel1.VerticalScroll.Value = dy
         End If
         dx = horizontalTop - (Panel1.PointToClient(PictureBox6.PointToScreen(New Point(e.X, e.Y))).X - mStartPoint.X)
-        If Panel1.HorizontalScroll.Visible = True AndAlso dx >= 0 Then
+        If Panel1.HorizontalScroll.Visible = True AndAlso dx >= 0 AndAlso dx <= Panel1.HorizontalScroll.Maximum Then
             Panel1.HorizontalScroll.Value = dx
         End If
         Application.DoEvents()

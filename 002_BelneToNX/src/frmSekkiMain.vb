@@ -165,7 +165,9 @@ Public Class frmSekkiMain
         ' never appears twice for the year.
         Dim Node As XmlNodeList = xmlSekDoc.SelectNodes("//二十四節季[contains(@date,'" & Nendo & "')]")
 
-        For Each targetNode As XmlNode In Node
+        ' The matches are copied first: a SelectNodes list is not kept valid while the document
+        ' changes.
+        For Each targetNode As XmlNode In Node.Cast(Of XmlNode).ToList()
             ' RemoveChild is called on xmlSekRoot, so the matched nodes must be its direct
             ' children.
             xmlSekRoot.RemoveChild(targetNode)
@@ -249,7 +251,7 @@ Public Class frmSekkiMain
         ' Header cells report index -1 and are skipped here.
         If e.ColumnIndex >= 0 And e.RowIndex >= 0 Then
 
-            If DataGridView1(e.ColumnIndex, e.RowIndex).Value Is Nothing Then Exit Sub      '空白セルの場合
+            If CStr(DataGridView1(e.ColumnIndex, e.RowIndex).Value) = "" Then Exit Sub      '空白セルの場合
 
             With DataGridView1(e.ColumnIndex, e.RowIndex)
                 .Style.Font = New Font("Arial", 9, FontStyle.Bold)
@@ -264,7 +266,7 @@ Public Class frmSekkiMain
 
         If e.ColumnIndex >= 0 And e.RowIndex >= 0 Then
 
-            If DataGridView1(e.ColumnIndex, e.RowIndex).Value Is Nothing Then Exit Sub
+            If CStr(DataGridView1(e.ColumnIndex, e.RowIndex).Value) = "" Then Exit Sub
 
 
             With DataGridView1(e.ColumnIndex, e.RowIndex)

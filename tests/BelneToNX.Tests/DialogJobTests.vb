@@ -57,6 +57,10 @@ Public Class DialogJobTests
         Dim first As String
         Using f As New frmSekkiMain
             f.Show()
+            Dim blank = Enumerable.Range(0, 37).ToLookup(Function(c) CStr(f.DataGridView1(c, 0).Value) = "")
+            TestEnv.Raise(f.DataGridView1, "OnCellMouseLeave", New DataGridViewCellEventArgs(blank(False).First, 0))
+            TestEnv.Raise(f.DataGridView1, "OnCellMouseEnter", New DataGridViewCellEventArgs(blank(True).First, 0))
+            Assert.Equal(Cursors.Default, f.DataGridView1.Cursor)    ' from a day onto a blank cell, no day to pick
             f.setBtn.PerformClick()
             first = f.SelBtn1_00.Text
             f.ComboBox1.SelectedIndex += 1

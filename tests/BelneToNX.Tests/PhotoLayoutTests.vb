@@ -1,8 +1,8 @@
 Imports BelneTo.NX
 
 ''' <summary>
-''' The photo view (a day's photo of a crop, its popup with the EXIF lines) and the garden layout
-''' (a page's column count saved and read back). PhotoExif.jpg is a small JPEG with EXIF tags.
+''' The photo view (a day's photo of a crop, its popup with the EXIF lines, its enlarged view) and
+''' the garden layout (a page's column count saved and read back). PhotoExif.jpg is a small JPEG with EXIF tags.
 ''' </summary>
 Public Class PhotoLayoutTests
     Public Sub New()
@@ -42,6 +42,33 @@ Public Class PhotoLayoutTests
                 Assert.Equal("なすの花が咲いた", f.Label2.Text)
             End Using
         Next
+    End Sub
+
+    <Fact>
+    Public Sub PhotoEnlargeViewZoomsDragsAndRunsItsSlideshow()
+        Using f As New frmPhotoEnlargeView
+            f.ImageLink = {New Bitmap(2000, 1500), New Bitmap(2000, 1500)}
+            f.Show()
+            Application.DoEvents()
+            Dim zoom As String = f.ssLabel3.Text
+            TestEnv.Raise(f.PictureBox6, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 60))
+            Assert.Equal(zoom, f.ssLabel3.Text)             ' a step finer than a wheel notch zooms nothing
+            TestEnv.Raise(f.ToolStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(f.tsToOriginal))
+            TestEnv.Raise(f.PictureBox6, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 20, 0))
+            TestEnv.Raise(f.PictureBox6, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 10, 10, 0))
+            Assert.Equal(10, f.Panel1.VerticalScroll.Value)
+            TestEnv.Raise(f.PictureBox6, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 10, -3000, 0))
+            Assert.Equal(10, f.Panel1.VerticalScroll.Value) ' past the scroll range
+            TestEnv.Raise(f.PictureBox6, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 10, -3000, 0))
+            TestEnv.Raise(f.ToolStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(f.tsSlide))
+            For i As Integer = 1 To 3
+                TestEnv.Raise(f.Timer2, "OnTick", EventArgs.Empty)
+            Next
+            TestEnv.Raise(f.ToolStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(f.tsSlideStop))
+            f.tsComboBox1.Text = "2"                        ' shorter than the 3 seconds gone
+            TestEnv.Raise(f.ToolStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(f.tsSlideStop))
+            Assert.True(f.Timer1.Enabled)                   ' resumed
+        End Using
     End Sub
 
     <Fact>
