@@ -239,7 +239,8 @@ Public Class frmPhotoEnlargeView
                 If Timer2.Enabled = True Then
                     ' On resume, the first photo change waits only for the seconds left. With
                     ' SlideCycle 5, paused at mCtr 3, the interval becomes 2000 ms; with none left
-                    ' (the cycle lowered while paused), 1000 ms. Timer1_Tick restores the full interval.
+                    ' (the cycle lowered while paused), 1000 ms. Timer1_Tick restores the full
+                    ' interval.
                     Timer1.Interval = Math.Max(SlideCycle - mCtr, 1) * 1000    ' 1秒刻みの処理を秒遅れで設定
                 End If
         End Select

@@ -2,7 +2,8 @@ Imports BelneTo.NX
 
 ''' <summary>
 ''' The photo view (a day's photo of a crop, its popup with the EXIF lines, its enlarged view) and
-''' the garden layout (a page's column count saved and read back). PhotoExif.jpg is a small JPEG with EXIF tags.
+''' the garden layout (a page's column count saved and read back). PhotoExif.jpg is a small JPEG
+''' with EXIF tags.
 ''' </summary>
 Public Class PhotoLayoutTests
     Public Sub New()
